@@ -370,7 +370,7 @@ Partial Public Class frmTweak
         ' with CurDir "C:\Apps" gives "foo.exe". The copy below therefore lands in the current
         ' directory, which must be the program's folder. A path shorter than CurDir plus one makes
         ' Right throw outside the Try.
-        AppName = Right(dlgVSFile.FileName, Len(dlgVSFile.FileName) - (Len(CurDir) + 1))
+        AppName = Microsoft.VisualBasic.Right(dlgVSFile.FileName, Len(dlgVSFile.FileName) - (Len(CurDir) + 1))
 
         Try
             ' Any copy failure is swallowed. No message appears, Preview stays disabled and

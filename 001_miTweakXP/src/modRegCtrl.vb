@@ -4,15 +4,15 @@ Module modRegCtrl
     ''' Declared Short but widened to Integer at each call; the value must stay negative, since
     ''' Windows reads -20 as the extended-style index.
     ''' </summary>
-    Private Const GWL_EXSTYLE As Short = -20
-    Private Const WS_EX_LAYERED = &H80000
+    Friend Const GWL_EXSTYLE As Short = -20
+    Friend Const WS_EX_LAYERED = &H80000
     Private Const WS_EX_TRANSPARENT = &H20
 
     ''' <summary>
     ''' Tells SetLayeredWindowAttributes to use only the alpha byte, so the colour-key argument of 0
     ''' has no effect.
     ''' </summary>
-    Private Const LWA_ALPHA = &H2
+    Friend Const LWA_ALPHA = &H2
 
     Public Const Version_Number = "2.3.3 R/2"
     Public LastLogonTheme As String
@@ -23,9 +23,9 @@ Module modRegCtrl
     Public isGuest As Boolean
 
     'Use to Turn on or off the transparent titlebar
-    Private Declare Function SetLayeredWindowAttributes Lib "user32" (ByVal hWnd As Integer, ByVal crey As Byte, ByVal bAlpha As Byte, ByVal dwFlags As Integer) As Integer
-    Private Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer) As Integer
-    Private Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
+    Friend Declare Function SetLayeredWindowAttributes Lib "user32" (ByVal hWnd As Integer, ByVal crey As Byte, ByVal bAlpha As Byte, ByVal dwFlags As Integer) As Integer
+    Friend Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer) As Integer
+    Friend Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
     Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
     Public Declare Sub GlobalMemoryStatus Lib "kernel32" (ByRef lpBuffer As MEMORYSTATUS)
     Public Declare Function SHShutDownDialog Lib "shell32" Alias "#60" (ByVal lType As Long) As Long
