@@ -26,7 +26,7 @@ Module modRegCtrl
     Friend Declare Function SetLayeredWindowAttributes Lib "user32" (ByVal hWnd As Integer, ByVal crey As Byte, ByVal bAlpha As Byte, ByVal dwFlags As Integer) As Integer
     Friend Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer) As Integer
     Friend Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (<MarshalAs(UnmanagedType.LPStr)> ByVal lpClassName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
     Public Declare Sub GlobalMemoryStatus Lib "kernel32" (ByRef lpBuffer As MEMORYSTATUS)
     Public Declare Function SHShutDownDialog Lib "shell32" Alias "#60" (ByVal lType As Long) As Long
 
