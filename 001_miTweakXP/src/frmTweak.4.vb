@@ -126,9 +126,8 @@ Partial Public Class frmTweak
         'Recent Documents menu
         '-----------------------------------------------------
         StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoRecentDocsMenu")
-        ' Only a missing NoRecentDocsMenu counts as shown. A stored 0 leaves the box unchecked,
-        ' even though the handler writes 0 for a checked box.
-        If StrReg_Val = "None" Then
+        ' The handler writes 0 for a checked box and 1 for a cleared one, so only 1 clears it.
+        If StrReg_Val <> "1" Then
             chkHideDoc.Checked = True
         Else
             chkHideDoc.Checked = False
@@ -137,7 +136,7 @@ Partial Public Class frmTweak
         'Show Help on Start menu
         '-----------------------------------------------------
         StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoSMHelp")
-        If StrReg_Val = "None" Then
+        If StrReg_Val <> "1" Then
             chkShowHelp.Checked = True
         Else
             chkShowHelp.Checked = False
@@ -189,7 +188,7 @@ Partial Public Class frmTweak
 
         'Show Our Organization
         '------------------------------------------------------------------------------------------------------------
-        StrReg_Val = Get_Regkey(RegType.LOCAL_MACHINE, "Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOrginization")
+        StrReg_Val = Get_Regkey(RegType.LOCAL_MACHINE, "Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOrganization")
         If StrReg_Val <> "None" Then
             txtOwnOrg.Text = StrReg_Val
         Else
@@ -322,8 +321,9 @@ Partial Public Class frmTweak
         'Get Recycle Bin Label
         '----------------------------------------------------------------------
         StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Windows\ShellNoRoam\MUICache", "@C:\WINDOWS\system32\SHELL32.dll,-8964")
-        ' No "None" check is made here, so a missing label puts the marker text itself in the box.
-        txtRecycleBin.Text = StrReg_Val
+        If StrReg_Val <> "None" Then
+            txtRecycleBin.Text = StrReg_Val
+        End If
 
         'Common Menu Section Starts here
         '-----------------------------------------------------------------------
@@ -688,10 +688,8 @@ Partial Public Class frmTweak
 
         Else
 
-            ' DeleteSubKeyTree removes the whole Settings key, not just MP3Encoding. Any other
-            ' values under MediaPlayer\Settings go with it. The next scan then finds no Settings
-            ' key and leaves chkMP3 unchecked.
-            Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\MediaPlayer\Settings")
+            ' Only MP3Encoding goes; the other Media Player settings stay.
+            Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\MediaPlayer\Settings\MP3Encoding")
             StatusBar_Text("MP3 Tweak had been disabled!!")
 
         End If

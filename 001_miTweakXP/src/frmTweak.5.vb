@@ -227,7 +227,7 @@ Partial Public Class frmTweak
 
     Private Sub btnOwnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOwnApply.Click
         Set_StrRegValue(RegType.LOCAL_MACHINE, "Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOwner", txtOwnName.Text)
-        Set_StrRegValue(RegType.LOCAL_MACHINE, "Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOrginization", txtOwnOrg.Text)
+        Set_StrRegValue(RegType.LOCAL_MACHINE, "Software\Microsoft\Windows NT\CurrentVersion", "RegisteredOrganization", txtOwnOrg.Text)
         StatusBar_Text("Tweak applied successfully, please log off to make changes in effect!")
     End Sub
 
@@ -359,24 +359,20 @@ Partial Public Class frmTweak
         End If
 
         ' Dir returns an empty string when no file matches, so a non-zero length means a manifest
-        ' already sits beside the program. From here only the dialog's FileName is used; the text
-        ' box is checked only for being non-empty.
-        If Len(Dir(dlgVSFile.FileName & ".manifest")) <> 0 Then
+        ' already sits beside the program.
+        If Len(Dir(txtVSPath.Text & ".manifest")) <> 0 Then
             Call MessageBox.Show("The Visual Style for this program already applied, please choose different program!", "Visual Style already applied", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
-        ' Strips the current directory and one backslash from the chosen path: "C:\Apps\foo.exe"
-        ' with CurDir "C:\Apps" gives "foo.exe". The copy below therefore lands in the current
-        ' directory, which must be the program's folder. A path shorter than CurDir plus one makes
-        ' Right throw outside the Try.
-        AppName = Microsoft.VisualBasic.Right(dlgVSFile.FileName, Len(dlgVSFile.FileName) - (Len(CurDir) + 1))
+        ' The program's file name: "C:\Apps\foo.exe" gives "foo.exe".
+        AppName = Microsoft.VisualBasic.Right(txtVSPath.Text, Len(txtVSPath.Text) - InStrRev(txtVSPath.Text, "\"))
 
         Try
             ' Any copy failure is swallowed. No message appears, Preview stays disabled and
             ' PathofApp keeps its last value.
-            FileCopy(AppPath & "\themes.exe.manifest", AppName & ".manifest")
-            PathofApp = dlgVSFile.FileName
+            FileCopy(AppPath & "\themes.exe.manifest", txtVSPath.Text & ".manifest")
+            PathofApp = txtVSPath.Text
             StatusBar_Text("Visual Style had been applied successfully to program file " & AppName & ".")
             btnPreview.Enabled = True
         Catch
@@ -511,6 +507,15 @@ Partial Public Class frmTweak
         ' Nothing and matches any title.
         Window = FindWindow(WinTitle, WinClass)
         If chkOL.Checked = Temp Then
+            SetTransparent(nmTLevel.Value, Window)
+        Else
+            SetTransparent(255, Window)
+        End If
+
+        WinTitle = ClassName.OLX
+        WinClass = Nothing
+        Window = FindWindow(WinTitle, WinClass)
+        If chkOE.Checked = Temp Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
