@@ -52,6 +52,7 @@ Public Class Randomizer
         'Randomizer
         '
         Me.ServiceName = "Dormevel.NET Random Theme Selector"
+        Me.CanShutdown = True
 
     End Sub
 

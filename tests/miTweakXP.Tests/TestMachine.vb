@@ -31,7 +31,11 @@ Friend Module TestMachine
         If Directory.Exists(Drive) Then Directory.Delete(Drive, True)
         Directory.CreateDirectory(Path.Combine(Drive, "Windows", "System32"))
         Directory.CreateDirectory(Path.Combine(Drive, "Windows", "Temp"))
+        For Each folder As String In {Output, Path.Combine(Drive, "Windows", "System32")}
+            Process.Start("ln", "-sfn """ & Drive & """ """ & Path.Combine(folder, "C:") & """").WaitForExit()
+        Next
         File.Delete(LogPath)
+        If Directory.Exists(Path.Combine(Root, "EventLog")) Then Directory.Delete(Path.Combine(Root, "EventLog"), True)
         Environment.SetEnvironmentVariable("SystemRoot", Path.Combine(Drive, "Windows"))
         Environment.CurrentDirectory = Output
     End Sub
