@@ -9,7 +9,8 @@ Public Class Shell
         command = Environment.ExpandEnvironmentVariables(command).Trim()
         Dim programEnd As Integer = If(command.StartsWith(""""), command.IndexOf(""""c, 1), command.IndexOf(" "c))
         If programEnd < 0 Then programEnd = command.Length
-        Dim program As New ProcessStartInfo(command.Substring(0, programEnd).Trim(""""c), command.Substring(programEnd).TrimStart(""""c).Trim())
+        ' Mono splits the arguments as a Unix shell would, so a Windows path's backslashes are doubled.
+        Dim program As New ProcessStartInfo(command.Substring(0, programEnd).Trim(""""c), command.Substring(programEnd).TrimStart(""""c).Trim().Replace("\", "\\"))
         program.UseShellExecute = False
         program.WindowStyle = If(windowStyle = 0, ProcessWindowStyle.Hidden, ProcessWindowStyle.Normal)
         Using started As Process = Process.Start(program)
