@@ -34,6 +34,15 @@ Friend Module TestMachine
         For Each folder As String In {Output, Path.Combine(Drive, "Windows", "System32")}
             Process.Start("ln", "-sfn """ & Drive & """ """ & Path.Combine(folder, "C:") & """").WaitForExit()
         Next
+        For Each hostProgram As String In {Path.Combine(Drive, "Windows", "Explorer.exe"), Path.Combine(Drive, "Windows", "regedit.exe"), Path.Combine(Root, "bin", "rundll32.exe")}
+            Directory.CreateDirectory(Path.GetDirectoryName(hostProgram))
+            File.Copy(Path.Combine(Output, "host-program"), hostProgram, True)
+            Process.Start("chmod", "+x """ & hostProgram & """").WaitForExit()
+        Next
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(Path.Combine(Root, "bin")) Then
+            Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        End If
+        Environment.SetEnvironmentVariable("XP_WINDOWS", "Shell_TrayWnd")
         File.Delete(LogPath)
         If Directory.Exists(Path.Combine(Root, "EventLog")) Then Directory.Delete(Path.Combine(Root, "EventLog"), True)
         Environment.SetEnvironmentVariable("SystemRoot", Path.Combine(Drive, "Windows"))
