@@ -26,9 +26,14 @@ Public Class LogonThemeServiceTests
     End Function
 
     <Fact>
-    Public Sub ShutdownWritesOneOfTheSavedScreensToUIHost()
+    Public Sub ShutdownWritesOneOfTheScreensSavedByTheLogonThemeTabToUIHost()
         Dim screens As String() = {"C:\Themes\Blue\logonui.exe", "C:\Themes\Red\logonui.exe", "C:\Themes\Green\logonui.exe"}
-        File.WriteAllText(Path.Combine(System32, "LogonTheme.ini"), String.Join(vbCr, screens) & vbCr)
+        Using form As New miTweak_XP.frmTweak()
+            For Each screen As String In screens
+                LogonThemeTabTests.AddToList(form, screen)
+            Next
+            TestMachine.Raise(form, "btnLogonThemeSave_Click")
+        End Using
 
         StartAndShutDown()
 

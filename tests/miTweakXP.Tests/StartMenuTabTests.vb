@@ -21,4 +21,35 @@ Public Class StartMenuTabTests
         End Using
         Assert.Equal("Acme Ltd", Value(CurrentVersion, "RegisteredOrganization"))
     End Sub
+
+    <Fact>
+    Public Sub MenuSpeedSavesAndRestoresItsDefault()
+        Using form As New frmTweak()
+            form.trkSpeed.Value = 250
+            Raise(form, "btnStartSave_Click")
+            Assert.Equal(" 250", Value("HKCU\Control Panel\Desktop", "MenuShowDelay"))
+
+            Raise(form, "btnRestore_Click")
+            Assert.Equal(" 400", Value("HKCU\Control Panel\Desktop", "MenuShowDelay"))
+            Assert.Equal(400, form.trkSpeed.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StealingFocusFlashesUntilClickedOrTheChosenTimes()
+        Using form As New frmTweak()
+            form.chkFlash.Checked = True
+            Raise(form, "chkFlash_Click")
+            Assert.Equal(200000, Value("HKCU\Control Panel\Desktop", "ForegroundLockTimeout"))
+
+            form.optFlashTimes.Checked = True
+            form.trkFlash.Value = 3
+            Raise(form, "btnFlashApply_Click")
+            Assert.Equal(3, Value("HKCU\Control Panel\Desktop", "ForegroundFlashCount"))
+
+            form.optFlash.Checked = True
+            Raise(form, "btnFlashApply_Click")
+            Assert.Equal(0, Value("HKCU\Control Panel\Desktop", "ForegroundFlashCount"))
+        End Using
+    End Sub
 End Class
