@@ -25,8 +25,11 @@ Module ScmHost
             Return 1
         ElseIf args(0) = "start" Then
             Return RunService(key, args.Skip(2).ToArray())
+        ElseIf CInt(key.GetValue("ProcessId", 0)) = 0 Then
+            Console.Error.WriteLine("The service " & args(1) & " is not running.")
+            Return 1
         Else
-            Syscall.kill(CInt(key.GetValue("ProcessId", 0)), If(args(0) = "stop", Signum.SIGTERM, Signum.SIGUSR1))
+            Syscall.kill(CInt(key.GetValue("ProcessId")), If(args(0) = "stop", Signum.SIGTERM, Signum.SIGUSR1))
         End If
         key.Close()
         Return 0

@@ -54,16 +54,18 @@ Friend Module TestMachine
         Return If(File.Exists(LogPath), File.ReadAllLines(LogPath), New String() {})
     End Function
 
+    Private Function Hive(ByVal key As String) As RegistryKey
+        Return If(key.StartsWith("HKLM\"), Registry.LocalMachine, If(key.StartsWith("HKU\"), Registry.Users, Registry.CurrentUser))
+    End Function
+
     Friend Function Value(ByVal key As String, ByVal name As String) As Object
-        Dim hive As RegistryKey = If(key.StartsWith("HKLM\"), Registry.LocalMachine, If(key.StartsWith("HKU\"), Registry.Users, Registry.CurrentUser))
-        Using opened As RegistryKey = hive.OpenSubKey(key.Substring(key.IndexOf("\"c) + 1))
+        Using opened As RegistryKey = Hive(key).OpenSubKey(key.Substring(key.IndexOf("\"c) + 1))
             Return If(opened Is Nothing, Nothing, opened.GetValue(name))
         End Using
     End Function
 
     Friend Sub SetValue(ByVal key As String, ByVal name As String, ByVal data As Object)
-        Dim hive As RegistryKey = If(key.StartsWith("HKLM\"), Registry.LocalMachine, If(key.StartsWith("HKU\"), Registry.Users, Registry.CurrentUser))
-        Using opened As RegistryKey = hive.CreateSubKey(key.Substring(key.IndexOf("\"c) + 1))
+        Using opened As RegistryKey = Hive(key).CreateSubKey(key.Substring(key.IndexOf("\"c) + 1))
             opened.SetValue(name, data)
             opened.Flush()
         End Using
