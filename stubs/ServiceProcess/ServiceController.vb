@@ -37,9 +37,6 @@ Namespace System.ServiceProcess
 
         ' Asks the stand-in host to start the service, and returns without waiting, as on Windows.
         Public Sub Start()
-            If Status = ServiceControllerStatus.Running Then
-                Throw New InvalidOperationException("An instance of the service is already running.")
-            End If
             Dim host As New ProcessStartInfo("mono", """" & Environment.GetEnvironmentVariable("XP_SCM_HOST") & """ start """ & serviceName & """")
             host.UseShellExecute = False
             Process.Start(host)

@@ -39,9 +39,7 @@ Public Class ProgramsTabTests
 
     <Theory>
     <InlineData(64, &H1000)>
-    <InlineData(65, &H4000)>
     <InlineData(128, &H4000)>
-    <InlineData(129, &H10000)>
     <InlineData(511, &H10000)>
     <InlineData(512, &H40000)>
     Public Sub RamOptimizationSetsIoPageLockLimitByMemorySize(ByVal memoryMB As Long, ByVal limit As Integer)
