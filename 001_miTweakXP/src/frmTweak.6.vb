@@ -316,16 +316,20 @@ Partial Public Class frmTweak
 
     Private Sub chkIOPageLimit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIOPageLimit.Click
 
-        Select Case IOPageLimit
-            Case 0 To 64
-                Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H1000)
-            Case 65 To 128
-                Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H4000)
-            Case 129 To 511
-                Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H10000)
-            Case Else
-                Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H40000)
-        End Select
+        If chkIOPageLimit.Checked = True Then
+            Select Case IOPageLimit
+                Case 0 To 64
+                    Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H1000)
+                Case 65 To 128
+                    Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H4000)
+                Case 129 To 511
+                    Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H10000)
+                Case Else
+                    Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", &H40000)
+            End Select
+        Else
+            Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit", 0)
+        End If
         StatusBar_Text("RAM optimization had been applied, please reboot.")
     End Sub
 

@@ -45,9 +45,25 @@ Public Class ProgramsTabTests
     Public Sub RamOptimizationSetsIoPageLockLimitByMemorySize(ByVal memoryMB As Long, ByVal limit As Integer)
         IOPageLimit = memoryMB
         Using form As New frmTweak()
+            form.chkIOPageLimit.Checked = True
             Raise(form, "chkIOPageLimit_Click")
         End Using
         Assert.Equal(limit, Value("HKLM\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit"))
+    End Sub
+
+    <Fact>
+    Public Sub ClearingRamOptimizationTurnsItOff()
+        IOPageLimit = 2048
+        Using form As New frmTweak()
+            form.chkIOPageLimit.Checked = True
+            Raise(form, "chkIOPageLimit_Click")
+            form.chkIOPageLimit.Checked = False
+            Raise(form, "chkIOPageLimit_Click")
+        End Using
+        Assert.Equal(0, Value("HKLM\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "IoPageLockLimit"))
+        Using form As frmTweak = StartupTests.ScannedForm()
+            Assert.False(form.chkIOPageLimit.Checked)
+        End Using
     End Sub
 
     <Fact>
