@@ -31,6 +31,7 @@ Friend Module TestMachine
         If Directory.Exists(Drive) Then Directory.Delete(Drive, True)
         Directory.CreateDirectory(Path.Combine(Drive, "Windows", "System32"))
         Directory.CreateDirectory(Path.Combine(Drive, "Windows", "Temp"))
+        Process.Start("ln", "-sfn Temp """ & Path.Combine(Drive, "Windows", "temp") & """").WaitForExit()
         For Each folder As String In {Output, Path.Combine(Drive, "Windows", "System32")}
             Process.Start("ln", "-sfn """ & Drive & """ """ & Path.Combine(folder, "C:") & """").WaitForExit()
         Next

@@ -47,6 +47,7 @@ Public Class UpdatesTests
 
     <Fact>
     Public Sub NewerVersionAcceptedSavesTheServedFileAndNeedsTheUpdater()
+        File.WriteAllText(Path.Combine(Drive, "Windows", "Temp", "miTweak-XP.exe.tmp"), "earlier download")
         Assert.Equal({"Update is available", "Update Failed"}, CheckForUpdates("2.3.4", DialogResult.Yes))
         Assert.Equal("served update", File.ReadAllText(Path.Combine(Drive, "Windows", "Temp", "miTweak-XP.exe.tmp")))
     End Sub
