@@ -46,21 +46,27 @@ Module ScmHost
             .Select(Function(t) CType(Activator.CreateInstance(t), ServiceBase)).ToList()
         Environment.CurrentDirectory = Path.Combine(Environment.GetEnvironmentVariable("SystemRoot"), "System32")
 
-        For Each service As ServiceBase In services
-            Handler("OnStart").Invoke(service, New Object() {args})
-        Next
-        key.SetValue("Status", CInt(ServiceControllerStatus.Running))
-        key.SetValue("ProcessId", Syscall.getpid())
-        key.Flush()
+        ' As the Windows SCM does, a handler's exception goes to the service's event log, and the service ends stopped.
+        Dim service As ServiceBase = Nothing
+        Try
+            For Each service In services
+                Handler("OnStart").Invoke(service, New Object() {args})
+            Next
+            key.SetValue("Status", CInt(ServiceControllerStatus.Running))
+            key.SetValue("ProcessId", Syscall.getpid())
+            key.Flush()
 
-        Dim request As Integer = UnixSignal.WaitAny(requests)
-        For Each service As ServiceBase In services
-            If request = StopRequest AndAlso service.CanStop Then
-                Handler("OnStop").Invoke(service, Nothing)
-            ElseIf request <> StopRequest AndAlso service.CanShutdown Then
-                Handler("OnShutdown").Invoke(service, Nothing)
-            End If
-        Next
+            Dim request As Integer = UnixSignal.WaitAny(requests)
+            For Each service In services
+                If request = StopRequest AndAlso service.CanStop Then
+                    Handler("OnStop").Invoke(service, Nothing)
+                ElseIf request <> StopRequest AndAlso service.CanShutdown Then
+                    Handler("OnShutdown").Invoke(service, Nothing)
+                End If
+            Next
+        Catch ex As TargetInvocationException
+            service.EventLog.WriteEntry(ex.InnerException.ToString(), EventLogEntryType.Error)
+        End Try
         key.SetValue("Status", CInt(ServiceControllerStatus.Stopped))
         key.DeleteValue("ProcessId", False)
         key.Close()
