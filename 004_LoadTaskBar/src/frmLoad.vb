@@ -48,13 +48,14 @@ Partial Public Class frmLoad
 
         Dim rkMyReg As RegistryKey
         Dim strTaskBarValue As String
-        rkMyReg = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", False)
+        ' CreateSubKey opens the key, and makes it on a profile that has none yet.
+        rkMyReg = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects")
         ' "None" marks a missing value. Stored text must parse as 0 to 255.
         strTaskBarValue = Convert.ToString(rkMyReg.GetValue("TaskBarValue", "None"))
         rkMyReg.Close()
         ' Is Registry Set?
         If strTaskBarValue = "None" Then
-            ' Reopened with write access, since the first open was read-only.
+            ' Reopened with write access to store the default.
             rkMyReg = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", True)
             ' Set Registry Value
             rkMyReg.SetValue("TaskBarValue", "255")

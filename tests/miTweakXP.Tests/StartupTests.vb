@@ -67,6 +67,8 @@ Public Class StartupTests
 
     <Fact>
     Public Sub LoadTaskBarStoresAndUsesOpaqueWhenNoValueIsStored()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects")
+
         RunLoadTaskBar()
 
         Assert.Contains("SetLayeredWindowAttributes Shell_TrayWnd alpha=255 flags=2", LogLines())
