@@ -51,7 +51,7 @@ Public Class Randomizer
         '
         'Randomizer
         '
-        Me.ServiceName = "Dormevel.NET Random Theme Selector"
+        Me.ServiceName = "Dormevel.NET Logon Theme Randomizer"
         Me.CanShutdown = True
 
     End Sub
@@ -89,7 +89,7 @@ Public Class Randomizer
     ' Int(3.6) gives 3.
     rndNumber = CInt(Int(ThemeList.Count * Rnd()))
     MyBase.EventLog.WriteEntry("Service Started succesfully!")
-    FileFound = True
+    FileFound = ThemeList.Count > 0
 
 
   End Sub
@@ -99,7 +99,7 @@ Public Class Randomizer
   End Sub
 
   Protected Overrides Sub OnShutdown()
-        ' ThemeList and rndNumber are only set when OnStart found the file.
+        ' ThemeList and rndNumber are only set when OnStart found the file with a theme in it.
         If FileFound = False Then Exit Sub ' don't do anything else if the file was not found
         ' we are here so probably a theme was selected, let's assign the randomized theme
         Dim registryKey As Microsoft.Win32.RegistryKey
