@@ -13,7 +13,7 @@ Public Class frmSplash
 	Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim isGuestAcc As Boolean = True
-        AppPath = Environment.CurrentDirectory
+        AppPath = Application.StartupPath
         ' Without this Show and Update, nothing would paint during the sleeps, which block the UI
         ' thread.
         Me.Show()
@@ -63,21 +63,22 @@ Public Class frmSplash
                     If (MessageBox.Show("The logon theme service is not started, do you want to start it?", "Service not running", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes) Then
                         randomizerSvc.Start()
                     Else
+                        randomizerSvc.Close()
                         Exit Sub
                     End If
                 End If
             Catch ex As InvalidOperationException
                 If (MessageBox.Show("miTweak-XP had detected that you do not have Logon Theme Randomizer installed." & vbCr & "Do you want to install it now?", "Install Service?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
-                    ' Dir looks in the current directory, the same one AppPath was taken from.
-                    If Dir("Install.bat") = "" Then
+                    ' Install.bat sits beside the program, in AppPath.
+                    If Dir(AppPath & "\Install.bat") = "" Then
                         MessageBox.Show("miTweak-XP could not find the install file.  Please contact the author of miTweak-XP regarding about this error message.", "Install file not found", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
                         ' Runs hidden and does not wait for the install to finish.
-                        Shell("Install.bat", AppWinStyle.Hide)
+                        Shell("""" & AppPath & "\Install.bat""", AppWinStyle.Hide)
                     End If
                 End If
             End Try
-            ' Releases the service handle on every path except the Exit Sub above.
+            ' Releases the service handle; the Exit Sub above releases it first.
             randomizerSvc.Close()
             randomizerSvc = Nothing
 

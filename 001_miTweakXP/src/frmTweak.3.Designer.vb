@@ -287,7 +287,7 @@ Partial Public Class frmTweak
         'mnuMain_System_Exit
         '
         Me.mnuMain_System_Exit.Index = 0
-        Me.mnuMain_System_Exit.Shortcut = System.Windows.Forms.Shortcut.CtrlX
+        Me.mnuMain_System_Exit.Shortcut = System.Windows.Forms.Shortcut.AltF4
         Me.mnuMain_System_Exit.Text = "E&xit"
         '
         'MenuItem2

@@ -511,10 +511,10 @@ Partial Public Class frmTweak
         Try
             Select Case ButtonName
                 Case "mnuMain_Tools_WE"
-                    ' WScript.Shell Run with window style 1 and wait set to True blocks until the
-                    ' launched program exits. The form does not respond while Explorer, regedit,
+                    ' WScript.Shell Run with window style 1 and wait set to False returns once the
+                    ' program has started, so the form stays responsive while Explorer, regedit,
                     ' Defrag or cmd stays open.
-                    RetVal = (MY_WSS.run("%SystemRoot%\Explorer.exe /e,/n, C:\", 1, True))
+                    RetVal = (MY_WSS.run("%SystemRoot%\Explorer.exe /e,/n, C:\", 1, False))
 
                 Case "mnuMain_Tools_IE"
                     ' Shell returns at once with the process id, unlike the Run calls, and it uses
@@ -522,24 +522,25 @@ Partial Public Class frmTweak
                     RetVal = Shell("C:\Program Files\Internet Explorer\IEXPLORE.EXE", AppWinStyle.NormalFocus)
 
                 Case "mnuMain_Tools_RE"
-                    RetVal = (MY_WSS.run("%SystemRoot%\regedit.exe", 1, True))
+                    RetVal = (MY_WSS.run("%SystemRoot%\regedit.exe", 1, False))
 
                 Case "Defrag"
-                    RetVal = (MY_WSS.run("%SystemRoot%\System32\dfrg.msc", 1, True))
+                    RetVal = (MY_WSS.run("%SystemRoot%\System32\dfrg.msc", 1, False))
 
                 Case "Cmd"
-                    RetVal = (MY_WSS.run("%SystemRoot%\System32\cmd.exe", 1, True))
+                    RetVal = (MY_WSS.run("%SystemRoot%\System32\cmd.exe", 1, False))
 
             End Select
 
         Catch
 
-            ' Error 53 is the Visual Basic "file not found" error. Every other failure returns
-            ' silently.
+            ' Error 53 is the Visual Basic "file not found" error. Every other failure shows its
+            ' own description.
             If Err.Number = 53 Then
                 MsgBox("Error 53: The system cannot find the specific application on your computer!!", MsgBoxStyle.Critical, "Error")
                 Return
             Else
+                MsgBox(Err.Description, MsgBoxStyle.Critical, "Error")
                 Return
             End If
 
@@ -604,18 +605,15 @@ Partial Public Class frmTweak
             ' Set Delay Startup Trans Value
             ' --- Begin Code for setting Delayed transvalue Code ===
             Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", ("TaskBarValue"), CStr(trkTransTB.Value))
-            ' The Run entry points to LoadTaskBar.exe in the current directory at the time of the
-            ' click, not necessarily the program's own folder. If the working directory changes,
-            ' the stored path changes with it.
-            Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Run", "TransBar", (CurDir() & "\LoadTaskBar.exe"))
+            ' The Run entry points to LoadTaskBar.exe in the program's own folder.
+            Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Run", "TransBar", (AppPath & "\LoadTaskBar.exe"))
         Else
 
             Dim SoftKey As RegistryKey
-            ' OpenSubKey returns Nothing when the Run key cannot be opened. DeleteValue throws
-            ' when TransBar is absent. Nothing here catches either case, so the box must already
-            ' match the Run entry.
+            ' OpenSubKey returns Nothing when the Run key cannot be opened. A TransBar entry that
+            ' is already gone is left as it is.
             SoftKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            SoftKey.DeleteValue("TransBar")
+            SoftKey.DeleteValue("TransBar", False)
             SoftKey.Close()
 
         End If

@@ -336,10 +336,10 @@ Partial Public Class frmTweak
 
     Private Sub btnbrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         dlgVSFile.Filter = "Program Files (*.exe)| *.exe"
-        ' The dialog result is not checked. On Cancel the box gets the previous FileName, or empty
-        ' text if none was chosen, and Apply rejects empty text.
-        dlgVSFile.ShowDialog()
-        txtVSPath.Text = dlgVSFile.FileName
+        ' On Cancel the box keeps what it holds, typed or chosen before.
+        If dlgVSFile.ShowDialog() = DialogResult.OK Then
+            txtVSPath.Text = dlgVSFile.FileName
+        End If
 
     End Sub
 
@@ -369,13 +369,14 @@ Partial Public Class frmTweak
         AppName = Microsoft.VisualBasic.Right(txtVSPath.Text, Len(txtVSPath.Text) - InStrRev(txtVSPath.Text, "\"))
 
         Try
-            ' Any copy failure is swallowed. No message appears, Preview stays disabled and
-            ' PathofApp keeps its last value.
+            ' A copy failure shows its description. Preview stays disabled and PathofApp keeps
+            ' its last value.
             FileCopy(AppPath & "\themes.exe.manifest", txtVSPath.Text & ".manifest")
             PathofApp = txtVSPath.Text
             StatusBar_Text("Visual Style had been applied successfully to program file " & AppName & ".")
             btnPreview.Enabled = True
         Catch
+            MessageBox.Show(Err.Description, "Visual Style Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

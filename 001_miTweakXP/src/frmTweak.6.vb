@@ -66,8 +66,9 @@ Partial Public Class frmTweak
 
     Private Sub btnLogonThemeBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogonThemeBrowse.Click
         dlgLogonTheme.Filter = "Logon UI Files (logonui.exe)|logonui.exe"
-        dlgLogonTheme.ShowDialog()
-        txtLogonTheme.Text = dlgLogonTheme.FileName
+        If dlgLogonTheme.ShowDialog() = DialogResult.OK Then
+            txtLogonTheme.Text = dlgLogonTheme.FileName
+        End If
     End Sub
 
     Private Sub btnLogonRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogonRemove.Click
@@ -190,16 +191,21 @@ Partial Public Class frmTweak
 
     Private Sub btnAddedUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddedUpdate.Click
         Dim Cnt As Integer
-        Dim S As New System.IO.FileStream("C:\Windows\System32\LogonTheme.ini", IO.FileMode.Create)
-        Dim sWriter As New System.IO.StreamWriter(S)
-        sWriter.BaseStream.Seek(0, IO.SeekOrigin.Begin)
+        Try
+            Dim S As New System.IO.FileStream("C:\Windows\System32\LogonTheme.ini", IO.FileMode.Create)
+            Dim sWriter As New System.IO.StreamWriter(S)
+            sWriter.BaseStream.Seek(0, IO.SeekOrigin.Begin)
 
-        For Cnt = 0 To lstThemeAdded.Items.Count - 1
-            sWriter.Write(lstThemeAdded.Items(Cnt) & vbCr)
-        Next
+            For Cnt = 0 To lstThemeAdded.Items.Count - 1
+                sWriter.Write(lstThemeAdded.Items(Cnt) & vbCr)
+            Next
 
-        sWriter.Close()
-        StatusBar_Text("Config file had been updated!")
+            sWriter.Close()
+            StatusBar_Text("Config file had been updated!")
+        Catch
+            StatusBar_Text("There were error while writing out to file.")
+            MessageBox.Show(Err.Description)
+        End Try
 
     End Sub
 

@@ -30,7 +30,10 @@ Public Class frmUpdates
             reader.Close()
 
 
-            If StrComp(strUpdates, "2.3.3 R/2") > 0 Then
+            ' The version numbers are compared as numbers, so 2.3.10 is newer than 2.3.3; the release
+            ' text after them decides only between equal numbers.
+            Dim Newer As Integer = New Version(Split(strUpdates, " ")(0)).CompareTo(New Version("2.3.3"))
+            If Newer > 0 OrElse (Newer = 0 AndAlso StrComp(strUpdates, "2.3.3 R/2") > 0) Then
 
                 Dim Selection As DialogResult = MessageBox.Show("There is a new version " + CStr(strUpdates) + " available from the web, do you want to download it?", "Update is available", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
 
@@ -85,6 +88,8 @@ Public Class frmUpdates
                 Exit Sub
             End If
 
+            ' The Updater replaces miTweak-XP.exe in its current folder, which must be the program's own.
+            ChDir(AppPath)
             If chkBackup.Checked = True Then
                 If Dir(CurDir() & "\miTweak-XP.exe.orig") <> "" Then
                     Kill(CurDir() & "\miTweak-XP.exe.orig")

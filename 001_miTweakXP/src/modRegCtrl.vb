@@ -262,6 +262,7 @@ Module modRegCtrl
                 ' LOCAL_USERS
                 RegHandle = Microsoft.Win32.Registry.Users.OpenSubKey(RegPath)
         End Select
+        If RegHandle Is Nothing Then Return "None"
         GetKey_Answer = Convert.ToString(RegHandle.GetValue(R_RegKey, "None"))
         RegHandle.Close()
         Return GetKey_Answer

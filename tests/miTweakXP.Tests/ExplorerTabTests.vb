@@ -49,16 +49,20 @@ Public Class ExplorerTabTests
     <Fact>
     Public Sub RunAtStartupWritesAndRemovesTheLoadTaskBarEntry()
         Dim run As String = "HKCU\Software\Microsoft\Windows\CurrentVersion\Run"
+        ' Started from a shortcut: the working folder is not the program's own.
+        AppPath = Path.Combine(Drive, "miTweak-XP")
         Using form As New frmTweak()
             form.trkTransTB.Value = 150
             form.chkRunTask.Checked = True
             Raise(form, "chkRunTask_Click")
             Assert.Equal("150", Value("HKCU\Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", "TaskBarValue"))
-            Assert.Equal(CurDir() & "\LoadTaskBar.exe", Value(run, "TransBar"))
+            Assert.Equal(AppPath & "\LoadTaskBar.exe", Value(run, "TransBar"))
 
             form.chkRunTask.Checked = False
             Raise(form, "chkRunTask_Click")
             Assert.Null(Value(run, "TransBar"))
+            ' Clearing it again once the entry is gone leaves nothing to remove.
+            Raise(form, "chkRunTask_Click")
         End Using
     End Sub
 

@@ -8,11 +8,23 @@ Public Class MenuTests
 
     <Fact>
     Public Sub ToolsStartExplorerAndRegistryEditorThroughWScriptShell()
+        ' The registry editor stays open for a while; the form does not wait for it.
+        File.AppendAllText(Path.Combine(Drive, "Windows", "regedit.exe"), "sleep 10" & vbLf)
+        Dim clock As Stopwatch = Stopwatch.StartNew()
         Using form As New frmTweak()
             Raise(form, "mnuMain_Tools_WE_Click")
             Raise(form, "mnuMain_Tools_RE_Click")
         End Using
-        Assert.Equal({"Explorer.exe /e,/n, C:\", "regedit.exe "}, LogLines())
+        Assert.True(clock.Elapsed.TotalSeconds < 5)
+        Threading.Thread.Sleep(500)
+        Assert.Equal({"Explorer.exe /e,/n, C:\", "regedit.exe "}, LogLines().OrderBy(Function(line) line, StringComparer.Ordinal))
+    End Sub
+
+    <Fact>
+    Public Sub ExitLeavesTheCutKeyToTextBoxes()
+        Using form As New frmTweak()
+            Assert.NotEqual(Windows.Forms.Shortcut.CtrlX, form.mnuMain_System_Exit.Shortcut)
+        End Using
     End Sub
 
     <Fact>

@@ -37,7 +37,10 @@ Public Class StartupTests
 
     <Fact>
     Public Sub ScanFallsBackToDefaultsWhenValuesAreMissing()
+        SetValue("HKLM\System\CurrentControlSet\Control\PriorityControl", "Win32PrioritySeparation", 24)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\ShellNoRoam\MUICache")
         Using form As frmTweak = ScannedForm()
+            Assert.Equal("", form.txtRecycleBin.Text)
             Assert.Equal(20D, form.numEndTOut.Value)
             Assert.Equal(400, form.trkSpeed.Value)
             Assert.Equal("0", form.txtL2Cache.Text)

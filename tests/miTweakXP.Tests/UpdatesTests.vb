@@ -39,9 +39,11 @@ Public Class UpdatesTests
         Assert.Equal({"No update is needed"}, CheckForUpdates(version, DialogResult.OK))
     End Sub
 
-    <Fact>
-    Public Sub NewerVersionDeclinedDownloadsNothing()
-        Assert.Equal({"Update is available"}, CheckForUpdates("2.3.4", DialogResult.No))
+    <Theory>
+    <InlineData("2.3.4")>
+    <InlineData("2.3.10")>
+    Public Sub NewerVersionDeclinedDownloadsNothing(ByVal version As String)
+        Assert.Equal({"Update is available"}, CheckForUpdates(version, DialogResult.No))
         Assert.False(File.Exists(Path.Combine(Drive, "Windows", "Temp", "miTweak-XP.exe.tmp")))
     End Sub
 
