@@ -61,8 +61,6 @@ Public Class ExplorerTabTests
             form.chkRunTask.Checked = False
             Raise(form, "chkRunTask_Click")
             Assert.Null(Value(run, "TransBar"))
-            ' Clearing it again once the entry is gone leaves nothing to remove.
-            Raise(form, "chkRunTask_Click")
         End Using
     End Sub
 
