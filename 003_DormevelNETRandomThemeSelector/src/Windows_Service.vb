@@ -100,7 +100,7 @@ Public Class Randomizer
 
   Protected Overrides Sub OnShutdown()
         ' ThemeList and rndNumber are only set when OnStart found the file with a theme in it.
-        If FileFound = False Then Exit Sub ' don't do anything else if the file was not found
+        If FileFound = False Then Exit Sub ' don't do anything else if the file was not found or held no theme
         ' we are here so probably a theme was selected, let's assign the randomized theme
         Dim registryKey As Microsoft.Win32.RegistryKey
     ' The key is opened writable because SetValue needs write access.
