@@ -2,6 +2,10 @@ Imports System.Web.Mail
 Imports System.ServiceProcess
 Imports System.Drawing.Drawing2D
 Imports Microsoft.Win32
+Imports System.ComponentModel
+Imports System.ServiceProcess.ServiceController
+Imports System.Threading
+Imports System.Security.Principal
 
 Partial Public Class frmTweak
     Inherits System.Windows.Forms.Form
