@@ -67,17 +67,17 @@ Public Class Randomizer
       FileFound = False
       Exit Sub
     End If
-            Dim theme, reader As String
+            Dim theme, line As String
     Dim sr As New IO.StreamReader(IO.File.Open(CurDir() & "\LogonTheme.ini", IO.FileMode.Open))
     Do
-      reader = sr.ReadLine
+      line = sr.ReadLine
 
           ' In Visual Basic an empty line equals vbNullString, so reading stops at the first blank
           ' line as well as at end of file.
-          If reader <> vbNullString Then
-            ThemeList.Add(reader)
+          If line <> vbNullString Then
+            ThemeList.Add(line)
           End If
-      Loop Until reader = vbNullString
+      Loop Until line = vbNullString
 
       For Each theme In ThemeList
       Debug.WriteLine(theme)

@@ -10,7 +10,7 @@ Partial Class frmTweak
     Friend WithEvents mnuMain_Tools_Lock As System.Windows.Forms.MenuItem
     Friend WithEvents mnuMain_Help As System.Windows.Forms.MenuItem
     Friend WithEvents mnuMain_Help_About As System.Windows.Forms.MenuItem
-    Friend WithEvents trkFlash As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numFlash As System.Windows.Forms.NumericUpDown
     Friend WithEvents tbTweakMain As System.Windows.Forms.TabControl
     Friend WithEvents tbLogin As System.Windows.Forms.TabPage
     Friend WithEvents tbStartup As System.Windows.Forms.TabPage
@@ -20,7 +20,7 @@ Partial Class frmTweak
     Friend WithEvents tbInternet As System.Windows.Forms.TabPage
     Friend WithEvents tbMisc As System.Windows.Forms.TabPage
     Friend WithEvents btnFlashApply As System.Windows.Forms.Button
-    Friend WithEvents tbMisc1 As System.Windows.Forms.TabPage
+    Friend WithEvents tbStartMenu As System.Windows.Forms.TabPage
     Friend WithEvents tbExplorer As System.Windows.Forms.TabPage
     Friend WithEvents chkRunTask As System.Windows.Forms.CheckBox
     Friend WithEvents Label55 As System.Windows.Forms.Label

@@ -25,7 +25,7 @@ Partial Public Class frmTweak
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
         Me.mnuEULA = New System.Windows.Forms.MenuItem
         Me.mnuOnline = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
+        Me.mnuMain_Updates = New System.Windows.Forms.MenuItem
         Me.mnuUpdates = New System.Windows.Forms.MenuItem
         Me.tbTweakMain = New System.Windows.Forms.TabControl
         Me.tbSystem = New System.Windows.Forms.TabPage
@@ -107,7 +107,7 @@ Partial Public Class frmTweak
         Me.lblClock = New System.Windows.Forms.Label
         Me.Label30 = New System.Windows.Forms.Label
         Me.Label28 = New System.Windows.Forms.Label
-        Me.tbMisc1 = New System.Windows.Forms.TabPage
+        Me.tbStartMenu = New System.Windows.Forms.TabPage
         Me.GroupBox6 = New System.Windows.Forms.GroupBox
         Me.btnRestore = New System.Windows.Forms.Button
         Me.btnStartSave = New System.Windows.Forms.Button
@@ -125,7 +125,7 @@ Partial Public Class frmTweak
         Me.Label55 = New System.Windows.Forms.Label
         Me.btnFlashApply = New System.Windows.Forms.Button
         Me.Label54 = New System.Windows.Forms.Label
-        Me.trkFlash = New System.Windows.Forms.NumericUpDown
+        Me.numFlash = New System.Windows.Forms.NumericUpDown
         Me.optFlashTimes = New System.Windows.Forms.RadioButton
         Me.optFlash = New System.Windows.Forms.RadioButton
         Me.Label50 = New System.Windows.Forms.Label
@@ -214,7 +214,7 @@ Partial Public Class frmTweak
         Me.btnAddedRefresh = New System.Windows.Forms.Button
         Me.btnAddedUpdate = New System.Windows.Forms.Button
         Me.Label39 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnRemoveAll = New System.Windows.Forms.Button
         Me.btnRemove = New System.Windows.Forms.Button
         Me.lstThemeAdded = New System.Windows.Forms.ListBox
         Me.Label38 = New System.Windows.Forms.Label
@@ -232,7 +232,7 @@ Partial Public Class frmTweak
         Me.stsNote_Timer = New System.Windows.Forms.Timer(Me.components)
         Me.dlgIEPic = New System.Windows.Forms.OpenFileDialog
         Me.dlgVSFile = New System.Windows.Forms.OpenFileDialog
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrTransparency = New System.Windows.Forms.Timer(Me.components)
         Me.ntfTweak = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.tmrClock = New System.Windows.Forms.Timer(Me.components)
         Me.tmrAction = New System.Windows.Forms.Timer(Me.components)
@@ -249,11 +249,11 @@ Partial Public Class frmTweak
         Me.Panel5.SuspendLayout()
         Me.Panel4.SuspendLayout()
         Me.Panel2.SuspendLayout()
-        Me.tbMisc1.SuspendLayout()
+        Me.tbStartMenu.SuspendLayout()
         Me.GroupBox6.SuspendLayout()
         CType(Me.trkSpeed, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox5.SuspendLayout()
-        CType(Me.trkFlash, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numFlash, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.tbStartup.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.tbEFX.SuspendLayout()
@@ -275,7 +275,7 @@ Partial Public Class frmTweak
         '
         'mnuMain
         '
-        Me.mnuMain.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuMain_System, Me.mnuMain_Tools, Me.mnuMain_Help, Me.MenuItem3})
+        Me.mnuMain.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuMain_System, Me.mnuMain_Tools, Me.mnuMain_Help, Me.mnuMain_Updates})
         '
         'mnuMain_System
         '
@@ -370,11 +370,11 @@ Partial Public Class frmTweak
         Me.mnuOnline.Index = 3
         Me.mnuOnline.Text = "miTweak-XP Online"
         '
-        'MenuItem3
+        'mnuMain_Updates
         '
-        Me.MenuItem3.Index = 3
-        Me.MenuItem3.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuUpdates})
-        Me.MenuItem3.Text = "&Updates"
+        Me.mnuMain_Updates.Index = 3
+        Me.mnuMain_Updates.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuUpdates})
+        Me.mnuMain_Updates.Text = "&Updates"
         '
         'mnuUpdates
         '
@@ -384,7 +384,7 @@ Partial Public Class frmTweak
         'tbTweakMain
         '
         Me.tbTweakMain.Appearance = System.Windows.Forms.TabAppearance.FlatButtons
-        Me.tbTweakMain.Controls.AddRange(New System.Windows.Forms.Control() {Me.tbSystem, Me.tbExplorer, Me.tbMisc, Me.tbMisc1, Me.tbStartup, Me.tbEFX, Me.tbInternet, Me.tbPrograms, Me.tbLogin, Me.tbLoginII})
+        Me.tbTweakMain.Controls.AddRange(New System.Windows.Forms.Control() {Me.tbSystem, Me.tbExplorer, Me.tbMisc, Me.tbStartMenu, Me.tbStartup, Me.tbEFX, Me.tbInternet, Me.tbPrograms, Me.tbLogin, Me.tbLoginII})
         Me.tbTweakMain.ImageList = Me.imgTweak
         Me.tbTweakMain.Name = "tbTweakMain"
         Me.tbTweakMain.SelectedIndex = 0
@@ -1196,15 +1196,15 @@ Partial Public Class frmTweak
         Me.Label28.TabIndex = 3
         Me.Label28.Text = "Automatic Shutdown Timer:"
         '
-        'tbMisc1
+        'tbStartMenu
         '
-        Me.tbMisc1.Controls.AddRange(New System.Windows.Forms.Control() {Me.GroupBox6, Me.GroupBox5})
-        Me.tbMisc1.ImageIndex = 12
-        Me.tbMisc1.Location = New System.Drawing.Point(4, 26)
-        Me.tbMisc1.Name = "tbMisc1"
-        Me.tbMisc1.Size = New System.Drawing.Size(718, 391)
-        Me.tbMisc1.TabIndex = 7
-        Me.tbMisc1.Text = "Start menu"
+        Me.tbStartMenu.Controls.AddRange(New System.Windows.Forms.Control() {Me.GroupBox6, Me.GroupBox5})
+        Me.tbStartMenu.ImageIndex = 12
+        Me.tbStartMenu.Location = New System.Drawing.Point(4, 26)
+        Me.tbStartMenu.Name = "tbStartMenu"
+        Me.tbStartMenu.Size = New System.Drawing.Size(718, 391)
+        Me.tbStartMenu.TabIndex = 7
+        Me.tbStartMenu.Text = "Start menu"
         '
         'GroupBox6
         '
@@ -1284,7 +1284,7 @@ Partial Public Class frmTweak
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.AddRange(New System.Windows.Forms.Control() {Me.chkFlash, Me.btnOwnApply, Me.Label57, Me.txtOwnOrg, Me.Label56, Me.txtOwnName, Me.Label55, Me.btnFlashApply, Me.Label54, Me.trkFlash, Me.optFlashTimes, Me.optFlash, Me.Label50})
+        Me.GroupBox5.Controls.AddRange(New System.Windows.Forms.Control() {Me.chkFlash, Me.btnOwnApply, Me.Label57, Me.txtOwnOrg, Me.Label56, Me.txtOwnName, Me.Label55, Me.btnFlashApply, Me.Label54, Me.numFlash, Me.optFlashTimes, Me.optFlash, Me.Label50})
         Me.GroupBox5.Location = New System.Drawing.Point(5, 3)
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(377, 387)
@@ -1390,15 +1390,15 @@ Partial Public Class frmTweak
         Me.Label54.TabIndex = 29
         Me.Label54.Text = "times."
         '
-        'trkFlash
+        'numFlash
         '
-        Me.trkFlash.Location = New System.Drawing.Point(123, 110)
-        Me.trkFlash.Maximum = New Decimal(New Integer() {50, 0, 0, 0})
-        Me.trkFlash.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.trkFlash.Name = "trkFlash"
-        Me.trkFlash.Size = New System.Drawing.Size(54, 20)
-        Me.trkFlash.TabIndex = 33
-        Me.trkFlash.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.numFlash.Location = New System.Drawing.Point(123, 110)
+        Me.numFlash.Maximum = New Decimal(New Integer() {50, 0, 0, 0})
+        Me.numFlash.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.numFlash.Name = "numFlash"
+        Me.numFlash.Size = New System.Drawing.Size(54, 20)
+        Me.numFlash.TabIndex = 33
+        Me.numFlash.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'optFlashTimes
         '
@@ -2278,7 +2278,7 @@ Partial Public Class frmTweak
         '
         'fraLoginII
         '
-        Me.fraLoginII.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnAddedRefresh, Me.btnAddedUpdate, Me.Label39, Me.Button1, Me.btnRemove, Me.lstThemeAdded, Me.Label38, Me.lstThemePath, Me.btnLogonThemeSave, Me.btnLogonThemeBrowse, Me.txtLogonTheme, Me.Label37, Me.btnLogonRemoveAll, Me.btnLogonRemove, Me.btnLogonAdd, Me.Label36})
+        Me.fraLoginII.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnAddedRefresh, Me.btnAddedUpdate, Me.Label39, Me.btnRemoveAll, Me.btnRemove, Me.lstThemeAdded, Me.Label38, Me.lstThemePath, Me.btnLogonThemeSave, Me.btnLogonThemeBrowse, Me.txtLogonTheme, Me.Label37, Me.btnLogonRemoveAll, Me.btnLogonRemove, Me.btnLogonAdd, Me.Label36})
         Me.fraLoginII.Dock = System.Windows.Forms.DockStyle.Fill
         Me.fraLoginII.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.fraLoginII.Name = "fraLoginII"
@@ -2316,14 +2316,14 @@ Partial Public Class frmTweak
         Me.Label39.Text = "The following themes are already added to the list:"
         Me.Label39.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Button1
+        'btnRemoveAll
         '
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(101, 337)
-        Me.Button1.Name = "Button1"
-        Me.Button1.TabIndex = 17
-        Me.Button1.Text = "Remove All"
+        Me.btnRemoveAll.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.btnRemoveAll.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnRemoveAll.Location = New System.Drawing.Point(101, 337)
+        Me.btnRemoveAll.Name = "btnRemoveAll"
+        Me.btnRemoveAll.TabIndex = 17
+        Me.btnRemoveAll.Text = "Remove All"
         '
         'btnRemove
         '
@@ -2478,9 +2478,9 @@ Partial Public Class frmTweak
         Me.dlgVSFile.InitialDirectory = "C:\Program Files"
         Me.dlgVSFile.Title = "Opening file"
         '
-        'Timer1
+        'tmrTransparency
         '
-        Me.Timer1.Interval = 2000
+        Me.tmrTransparency.Interval = 2000
         '
         'ntfTweak
         '
@@ -2521,11 +2521,11 @@ Partial Public Class frmTweak
         Me.Panel5.ResumeLayout(False)
         Me.Panel4.ResumeLayout(False)
         Me.Panel2.ResumeLayout(False)
-        Me.tbMisc1.ResumeLayout(False)
+        Me.tbStartMenu.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)
         CType(Me.trkSpeed, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox5.ResumeLayout(False)
-        CType(Me.trkFlash, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numFlash, System.ComponentModel.ISupportInitialize).EndInit()
         Me.tbStartup.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
         Me.tbEFX.ResumeLayout(False)

@@ -3,7 +3,7 @@ Option Explicit On
 Partial Public Class frmTweak
 	Inherits System.Windows.Forms.Form
 
-    Private Class ClassName
+    Private Class WindowClass
 
         '-----------------------------------------
         'These constants are used to retrieve window info
@@ -185,7 +185,7 @@ Partial Public Class frmTweak
         StatusBar_Text("Item " & strTmpThemeFile & " had been removed from the list.")
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnRemoveAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveAll.Click
         lstThemeAdded.Items.Clear()
     End Sub
 

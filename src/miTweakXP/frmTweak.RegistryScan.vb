@@ -166,14 +166,14 @@ Partial Public Class frmTweak
 
         'Flash seconds how long.....
         StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Control Panel\Desktop", "ForegroundFlashCount")
-        ' A flash count of 0 or a missing value selects the plain option and leaves trkFlash
-        ' unchanged. Any other count is put on trkFlash.
+        ' A flash count of 0 or a missing value selects the plain option and leaves numFlash
+        ' unchanged. Any other count is put on numFlash.
         If StrReg_Val = "0" Or StrReg_Val = "None" Then
             optFlash.Checked = True
 
         Else
             optFlashTimes.Checked = True
-            trkFlash.Value = CDec(StrReg_Val)
+            numFlash.Value = CDec(StrReg_Val)
 
         End If
 
@@ -562,10 +562,10 @@ Partial Public Class frmTweak
         End
     End Sub
     Private Sub mnuMain_Help_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMain_Help_About.Click
-        Dim frmSplash As New frmAboutProg
+        Dim frmAbout As New frmAboutProg
         ' The About form is shown modally, owned by this form.
-        frmSplash.ShowDialog(Me)
-        frmSplash = Nothing
+        frmAbout.ShowDialog(Me)
+        frmAbout = Nothing
     End Sub
 
 #Region "Tools Menu Codes"

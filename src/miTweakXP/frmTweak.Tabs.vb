@@ -176,7 +176,7 @@ Partial Public Class frmTweak
             optFlash.Enabled = False
             optFlashTimes.Enabled = False
             btnFlashApply.Enabled = False
-            trkFlash.Enabled = False
+            numFlash.Enabled = False
             
         Else
             ' 200000 ms is 200 seconds during which other programs cannot take focus and flash
@@ -186,13 +186,13 @@ Partial Public Class frmTweak
             optFlash.Enabled = True
             optFlashTimes.Enabled = True
             btnFlashApply.Enabled = True
-            trkFlash.Enabled = True
+            numFlash.Enabled = True
         End If
     End Sub
 
     Private Sub optFlash_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optFlash.CheckedChanged
-        ' The trackbar count does not apply in this mode.
-        trkFlash.Enabled = False
+        ' The flash count does not apply in this mode.
+        numFlash.Enabled = False
     End Sub
 
     Private Sub optFlashTimes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optFlashTimes.CheckedChanged
@@ -200,10 +200,10 @@ Partial Public Class frmTweak
         ch = True
         If chkFlash.Checked = ch Then
             ' The count can only be edited while flashing is turned on.
-            trkFlash.Enabled = True
+            numFlash.Enabled = True
             Exit Sub
         Else
-            trkFlash.Enabled = False
+            numFlash.Enabled = False
             Exit Sub
         End If
     End Sub
@@ -213,10 +213,10 @@ Partial Public Class frmTweak
         ch = True
         If optFlash.Checked = ch Then
             ' A flash count of 0 keeps the button flashing until the window is activated, so the
-            ' trackbar count is not used.
+            ' count box is not used.
             Set_DWORDRegValue(RegType.CURRENT_USER, "Control Panel\Desktop", "ForegroundFlashCount", 0)
         Else
-            Set_DWORDRegValue(RegType.CURRENT_USER, "Control Panel\Desktop", "ForegroundFlashCount", trkFlash.Value)
+            Set_DWORDRegValue(RegType.CURRENT_USER, "Control Panel\Desktop", "ForegroundFlashCount", numFlash.Value)
         End If
         StatusBar_Text("Tweak applied successfully, please log off to make changes in effect!")
     End Sub
@@ -481,7 +481,7 @@ Partial Public Class frmTweak
     ''' Runs on every tick while enabled. Unchecked boxes reset their window to 255, fully opaque,
     ''' so clearing a box undoes the effect on the next tick.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub tmrTransparency_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTransparency.Tick
         Dim Temp As Boolean
 
         Dim WinClass As String
@@ -513,7 +513,7 @@ Partial Public Class frmTweak
             SetTransparent(255, Window)
         End If
 
-        WinTitle = ClassName.OLX
+        WinTitle = WindowClass.OLX
         WinClass = Nothing
         Window = FindWindow(WinTitle, WinClass)
         If chkOE.Checked = Temp Then
@@ -632,12 +632,12 @@ Partial Public Class frmTweak
 
         '-- Disable Frame
         If chkEFX.Checked = Temp Then
-            Timer1.Enabled = False
+            tmrTransparency.Enabled = False
             fraEFX.Enabled = False
 
         Else
             fraEFX.Enabled = True
-            Timer1.Enabled = True
+            tmrTransparency.Enabled = True
         End If
     End Sub
 

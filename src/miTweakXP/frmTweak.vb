@@ -84,7 +84,7 @@ Partial Public Class frmTweak
     Friend WithEvents chkDiskAlloc As System.Windows.Forms.CheckBox
     Friend WithEvents chkThumbNail As System.Windows.Forms.CheckBox
     Friend WithEvents mnuUpdates As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuMain_Updates As System.Windows.Forms.MenuItem
     Friend WithEvents trkTransTB As System.Windows.Forms.TrackBar
     Friend WithEvents mnuEULA As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
@@ -95,7 +95,7 @@ Partial Public Class frmTweak
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents btnAddedUpdate As System.Windows.Forms.Button
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnRemoveAll As System.Windows.Forms.Button
     Friend WithEvents btnRemove As System.Windows.Forms.Button
     ''' <summary>
     ''' SelectedIndex is -1 when no item is selected, so removing the selection needs that check
@@ -182,7 +182,7 @@ Partial Public Class frmTweak
     Friend WithEvents chkmIRC As System.Windows.Forms.CheckBox
     Friend WithEvents mnuSystem_Min As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tmrTransparency As System.Windows.Forms.Timer
     Friend WithEvents chkPEdit As System.Windows.Forms.CheckBox
     Friend WithEvents chkIE As System.Windows.Forms.CheckBox
     Friend WithEvents Label4 As System.Windows.Forms.Label

@@ -28,7 +28,7 @@ Partial Class frmUpdates
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.lblNote = New System.Windows.Forms.Label
         Me.btnCancel = New System.Windows.Forms.Button
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrProgress = New System.Windows.Forms.Timer(Me.components)
         Me.GroupBox1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -104,9 +104,9 @@ Partial Class frmUpdates
         Me.btnCancel.TabIndex = 3
         Me.btnCancel.Text = "C&ancel"
         '
-        'Timer1
+        'tmrProgress
         '
-        Me.Timer1.Interval = 100
+        Me.tmrProgress.Interval = 100
         '
         'frmUpdates
         '
@@ -139,5 +139,5 @@ Partial Class frmUpdates
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents lblNote As System.Windows.Forms.Label
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tmrProgress As System.Windows.Forms.Timer
 End Class

@@ -62,10 +62,10 @@ Public Class frmUpdates
             Dim wClient As New WebClient
 
             lblProgress.Text = "Downloading Updates, This will take several minutes depending on your connection speed.."
-            Timer1.Enabled = True
+            tmrProgress.Enabled = True
             Dim bytesUpdate As Byte() = wClient.DownloadData(StrLink)
             prgUpdate.Value = prgUpdate.Maximum
-            Timer1.Enabled = False
+            tmrProgress.Enabled = False
 
             If Dir(WindowRoot & "\temp\miTweak-XP.exe.tmp") <> "" Then
                 Kill(WindowRoot & "\temp\miTweak-XP.exe.tmp")
@@ -114,7 +114,7 @@ Public Class frmUpdates
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub tmrProgress_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrProgress.Tick
         On Error Resume Next
         If prgUpdate.Value = prgUpdate.Maximum Then
             prgUpdate.Value = 0

@@ -22,8 +22,8 @@ Module modShutdown
     ''' LookupPrivilegeValue and passed on unchanged.
     ''' </summary>
     Private Structure LUID
-        Dim UsedPart As Integer
-        Dim IgnoredForNowHigh32BitPart As Integer
+        Dim LowPart As Integer
+        Dim HighPart As Integer
     End Structure
 
     ''' <summary>
@@ -49,7 +49,7 @@ Module modShutdown
         Dim hdlTokenHandle As Integer
         Dim tmpLuid As LUID
         Dim tkp As TOKEN_PRIVILEGES
-        Dim tkpNewButIgnored As TOKEN_PRIVILEGES
+        Dim tkpPrevious As TOKEN_PRIVILEGES
         Dim lBufferNeeded As Integer
 
         hdlProcessHandle = GetCurrentProcess()
@@ -64,9 +64,9 @@ Module modShutdown
         tkp.Attributes = SE_PRIVILEGE_ENABLED
 
 
-        ' The previous state is written into tkpNewButIgnored, and its size is passed as the
+        ' The previous state is written into tkpPrevious, and its size is passed as the
         ' buffer length.
-        Call AdjustTokenPrivileges(hdlTokenHandle, 0, tkp, Len(tkpNewButIgnored), tkpNewButIgnored, lBufferNeeded)
+        Call AdjustTokenPrivileges(hdlTokenHandle, 0, tkp, Len(tkpPrevious), tkpPrevious, lBufferNeeded)
 
     End Sub
 

@@ -12,7 +12,7 @@ Public Class EnhanceFxTabTests
         Using form As New frmTweak()
             form.chkOE.Checked = True
             form.nmTLevel.Value = 150
-            Raise(form, "Timer1_Tick")
+            Raise(form, "tmrTransparency_Tick")
         End Using
         Dim log As String() = LogLines()
         Assert.Contains("SetLayeredWindowAttributes Outlook Express Browser Class alpha=150 flags=2", log)

@@ -61,7 +61,7 @@ Public Class LogonThemeTabTests
             Raise(form, "btnAddedUpdate_Click")
             Assert.Equal("C:\Themes\Red\logonui.exe" & vbCr, File.ReadAllText(ThemeList))
 
-            Raise(form, "Button1_Click")
+            Raise(form, "btnRemoveAll_Click")
             Raise(form, "btnAddedUpdate_Click")
         End Using
         Assert.Equal("", File.ReadAllText(ThemeList))

@@ -43,7 +43,7 @@ Public Class StartMenuTabTests
             Assert.Equal(200000, Value("HKCU\Control Panel\Desktop", "ForegroundLockTimeout"))
 
             form.optFlashTimes.Checked = True
-            form.trkFlash.Value = 3
+            form.numFlash.Value = 3
             Raise(form, "btnFlashApply_Click")
             Assert.Equal(3, Value("HKCU\Control Panel\Desktop", "ForegroundFlashCount"))
 

@@ -1,4 +1,4 @@
-Module Module1
+Module modUpdater
     Dim args As String() = System.Environment.GetCommandLineArgs
     Dim SystemRoot As String = System.Environment.ExpandEnvironmentVariables("%SystemRoot%")
 
