@@ -12,7 +12,6 @@ Public Class frmSplash
 	''' </summary>
 	Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim isGuestAcc As Boolean = True
         AppPath = Application.StartupPath
         ' Without this Show and Update, nothing would paint during the sleeps, which block the UI
         ' thread.
@@ -39,8 +38,8 @@ Public Class frmSplash
         lblDisclaimer.Refresh()
         Thread.Sleep(500)
         isGuest = principal.IsInRole(WindowsBuiltInRole.Guest)
-        ' isGuestAcc is always True, so this is simply a guest test; End stops the whole process.
-        If isGuest = isGuestAcc Then
+        ' End stops the whole process.
+        If isGuest = True Then
             MessageBox.Show("miTweak-XP detected that you are running a Guest account, therefore, miTweak-XP will not load!", "Guest detected!")
             End
         Else

@@ -26,22 +26,20 @@ Partial Public Class frmTweak
 
     Private Sub tmrAction_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAction.Tick
         Dim tmpU, tmpTime As String
-        Dim blnTrue As Boolean
-        blnTrue = True
 
         tmpU = Format(Now, "Short Date") & "  " & lblClock.Text
         tmpTime = lblActionTime.Text
 
         If tmpTime = tmpU Then
-            If optShutdown.Checked = blnTrue Then
+            If optShutdown.Checked = True Then
                 Call ShutDown()
                 tmrAction.Enabled = False
                 End
-            ElseIf optLogOff.Checked = blnTrue Then
+            ElseIf optLogOff.Checked = True Then
                 Call LogOff()
                 tmrAction.Enabled = False
                 End
-            ElseIf optRestart.Checked = blnTrue Then
+            ElseIf optRestart.Checked = True Then
                 Call ReStart()
                 tmrAction.Enabled = False
                 End
@@ -96,7 +94,7 @@ Partial Public Class frmTweak
             Exit Sub
         End If
 
-        Dim Cnt, Cnt2 As Integer
+        Dim Cnt As Integer
 
         If lstThemePath.Items.Count = Nothing Then
             lstThemePath.Items.Add(txtLogonTheme.Text)
@@ -214,10 +212,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkCDR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCDR.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkCDR.Checked = blnTrue Then
+        If chkCDR.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoCDBurning", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoCDBurning", 0)
@@ -226,10 +221,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkRightClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRightClick.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkRightClick.Checked = blnTrue Then
+        If chkRightClick.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewContextMenu", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewContextMenu", 0)
@@ -238,10 +230,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkMouseFocus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMouseFocus.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkMouseFocus.Checked = blnTrue Then
+        If chkMouseFocus.Checked = True Then
             Set_StrRegValue(RegType.CURRENT_USER, "Control Panel\Mouse", "SnapToDefaultButton", "1")
         Else
             Set_StrRegValue(RegType.CURRENT_USER, "Control Panel\Mouse", "SnapToDefaultButton", "0")
@@ -266,10 +255,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkThumbNail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkThumbNail.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkThumbNail.Checked = blnTrue Then
+        If chkThumbNail.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "DisableThumbnailCache", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "DisableThumbnailCache", 0)
@@ -278,10 +264,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkDiskAlloc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDiskAlloc.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkDiskAlloc.Checked = blnTrue Then
+        If chkDiskAlloc.Checked = True Then
             Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\FileSystem", "ContigFileAllocSize", 512)
         Else
             Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\FileSystem", "ContigFileAllocSize", 0)
@@ -305,10 +288,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkLowDisc_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLowDisc.CheckedChanged
-        Dim BlnTrue As Boolean
-        BlnTrue = True
-
-        If chkLowDisc.Checked = BlnTrue Then
+        If chkLowDisc.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoLowDiskSpaceChecks", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoLowDiskSpaceChecks", 0)
@@ -340,10 +320,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkNoStartmenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNoStartmenu.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkNoStartmenu.Checked = blnTrue Then
+        If chkNoStartmenu.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoChangeStartMenu", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoChangeStartMenu", 0)
@@ -353,10 +330,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkNoLastLogon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNoLastLogon.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkNoLastLogon.Checked = blnTrue Then
+        If chkNoLastLogon.Checked = True Then
             Set_StrRegValue(RegType.LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DontDisplayLastUserName", "1")
         Else
             Set_StrRegValue(RegType.LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DontDisplayLastUserName", "0")
@@ -366,10 +340,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkNoFileType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNoFileType.Click
-        Dim blnTrue As Boolean
-        blnTrue = True
-
-        If chkNoFileType.Checked = blnTrue Then
+        If chkNoFileType.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoFileAssociate", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoFileAssociate", 0)

@@ -505,8 +505,6 @@ Partial Public Class frmTweak
     '------------------------------------------------------------------------------------------
     Protected Sub MenuClick(ByVal ButtonName As String)
 
-        Dim RetVal
-
         Dim MY_WSS = CreateObject("WScript.Shell")
         Try
             Select Case ButtonName
@@ -514,21 +512,21 @@ Partial Public Class frmTweak
                     ' WScript.Shell Run with window style 1 and wait set to False returns once the
                     ' program has started, so the form stays responsive while Explorer, regedit,
                     ' Defrag or cmd stays open.
-                    RetVal = (MY_WSS.run("%SystemRoot%\Explorer.exe /e,/n, C:\", 1, False))
+                    MY_WSS.run("%SystemRoot%\Explorer.exe /e,/n, C:\", 1, False)
 
                 Case "mnuMain_Tools_IE"
                     ' Shell returns at once with the process id, unlike the Run calls, and it uses
                     ' a fixed install path.
-                    RetVal = Shell("C:\Program Files\Internet Explorer\IEXPLORE.EXE", AppWinStyle.NormalFocus)
+                    Shell("C:\Program Files\Internet Explorer\IEXPLORE.EXE", AppWinStyle.NormalFocus)
 
                 Case "mnuMain_Tools_RE"
-                    RetVal = (MY_WSS.run("%SystemRoot%\regedit.exe", 1, False))
+                    MY_WSS.run("%SystemRoot%\regedit.exe", 1, False)
 
                 Case "Defrag"
-                    RetVal = (MY_WSS.run("%SystemRoot%\System32\dfrg.msc", 1, False))
+                    MY_WSS.run("%SystemRoot%\System32\dfrg.msc", 1, False)
 
                 Case "Cmd"
-                    RetVal = (MY_WSS.run("%SystemRoot%\System32\cmd.exe", 1, False))
+                    MY_WSS.run("%SystemRoot%\System32\cmd.exe", 1, False)
 
             End Select
 
@@ -584,8 +582,7 @@ Partial Public Class frmTweak
     Private Sub mnuMain_Tools_Lock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMain_Tools_Lock.Click
         ' rundll32 runs LockWorkStation in a separate process, and the returned process id is
         ' discarded.
-        Dim ProID As Object = Shell("rundll32.exe user32.dll, LockWorkStation", AppWinStyle.MinimizedFocus)
-        ProID = Nothing
+        Shell("rundll32.exe user32.dll, LockWorkStation", AppWinStyle.MinimizedFocus)
     End Sub
 #End Region
 
@@ -598,10 +595,8 @@ Partial Public Class frmTweak
     Private Sub chkRunTask_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRunTask.Click
         ' This handler uses Click, not CheckedChanged, so QueryRegistry setting chkRunTask.Checked
         ' does not add or remove the Run entry. Only a user click does.
-        Dim CheckValue As Boolean
-        CheckValue = True
 
-        If chkRunTask.Checked = CheckValue Then
+        If chkRunTask.Checked = True Then
             ' Set Delay Startup Trans Value
             ' --- Begin Code for setting Delayed transvalue Code ===
             Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", ("TaskBarValue"), CStr(trkTransTB.Value))
@@ -633,13 +628,10 @@ Partial Public Class frmTweak
 
     'Hide Recent Document Show 
     Private Sub chkHideDoc_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHideDoc.CheckedChanged
-        Dim CheckValue As Boolean
-        CheckValue = True
-
         ' CheckedChanged also fires when QueryRegistry sets this box. Loading can then rewrite
         ' NoRecentDocsMenu and show the logoff message. Checked maps to 0, which is the inverse of
         ' the policy name.
-        If chkHideDoc.Checked = CheckValue Then
+        If chkHideDoc.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoRecentDocsMenu", 0)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoRecentDocsMenu", 1)
@@ -650,12 +642,9 @@ Partial Public Class frmTweak
 
     'Show Help on Start menu
     Private Sub chkShowHelp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowHelp.CheckedChanged
-        Dim CheckValue As Boolean
-        CheckValue = True
-
         ' Same as chkHideDoc: a checked box writes NoSMHelp = 0. Setting Checked in code at
         ' startup also runs this handler.
-        If chkShowHelp.Checked = CheckValue Then
+        If chkShowHelp.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoSMHelp", 0)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoSMHelp", 1)
@@ -669,10 +658,8 @@ Partial Public Class frmTweak
     Private Sub chkMP3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMP3.Click
         ' This handler uses Click so the startup scan can set chkMP3 without creating or deleting
         ' registry keys.
-        Dim CheckValue As Boolean
-        CheckValue = True
 
-        If chkMP3.Checked = CheckValue Then
+        If chkMP3.Checked = True Then
             ' The MP3Encoding key is created before its values are set. The rates are in bits per
             ' second, for example 192000 is 192 kbps. The startup scan looks only at HighRate when
             ' it decides whether this box is checked.
@@ -709,8 +696,6 @@ Partial Public Class frmTweak
 
     Private Sub btnLoginApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoginApply.Click
 
-        Dim CheckValue As Boolean
-        CheckValue = True
 
         ' Both notice strings are written as typed, empty text included.
         Set_StrRegValue(RegType.LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "LegalNoticeCaption", txtLoginTitle.Text)
@@ -718,7 +703,7 @@ Partial Public Class frmTweak
 
         ' Only two colour names are ever written: "Metallic" for optMetal, and "Normal" for
         ' anything else.
-        If optMetal.Checked = CheckValue Then
+        If optMetal.Checked = True Then
             Set_StrRegValue(RegType.LOCAL_USERS, ".DEFAULT\Software\Microsoft\Windows\CurrentVersion\ThemeManager", "ColorName", "Metallic")
         Else
             Set_StrRegValue(RegType.LOCAL_USERS, ".DEFAULT\Software\Microsoft\Windows\CurrentVersion\ThemeManager", "ColorName", "Normal")

@@ -32,7 +32,7 @@ Partial Public Class frmTweak
         Set_StrRegValue(RegType.LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "UIHost", txtThemePath.Text)
         ' Locks the workstation right after the registry write so the new UIHost can be seen at
         ' once; the write must come first.
-        Dim RetVal As Long = Shell("rundll32.exe user32.dll, LockWorkStation")
+        Shell("rundll32.exe user32.dll, LockWorkStation")
         ' Remembered so the Login tab can show this path again when it is reselected.
         LastLogonTheme = txtThemePath.Text
         StatusBar_Text("Tweak had been saved, please use either Preview button or log off to take effect!")
@@ -43,9 +43,7 @@ Partial Public Class frmTweak
     ''' this HKLM value and shows the reboot note.
     ''' </summary>
     Private Sub chkPaging_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPaging.CheckedChanged
-        Dim ch As Boolean
-        ch = True
-        If chkPaging.Checked = ch Then
+        If chkPaging.Checked = True Then
             ' 1 keeps kernel-mode code and drivers in RAM instead of paging them out; it is read
             ' at boot.
             Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "DisablePagingExecutive", 1)
@@ -56,9 +54,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkClearPage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkClearPage.CheckedChanged
-        Dim ch As Boolean
-        ch = True
-        If chkClearPage.Checked = ch Then
+        If chkClearPage.Checked = True Then
             ' 1 makes Windows clear the page file at every shutdown, which slows shutdown.
             Set_DWORDRegValue(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management", "ClearPageFileAtShutdown", 1)
         Else
@@ -145,9 +141,7 @@ Partial Public Class frmTweak
     ''' box in code writes nothing.
     ''' </summary>
     Private Sub chkNoDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNoDocs.Click
-        Dim ch As Boolean
-        ch = True
-        If chkNoDocs.Checked = ch Then
+        If chkNoDocs.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoRecentDocsHistory", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoRecentDocsHistory", 0)
@@ -156,9 +150,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub chkClearDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkClearDoc.Click
-        Dim ch As Boolean
-        ch = True
-        If chkClearDoc.Checked = ch Then
+        If chkClearDoc.Checked = True Then
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "ClearRecentDocsOnExit", 1)
         Else
             Set_DWORDRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "ClearRecentDocsOnExit", 0)
@@ -196,9 +188,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub optFlashTimes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optFlashTimes.CheckedChanged
-        Dim ch As Boolean
-        ch = True
-        If chkFlash.Checked = ch Then
+        If chkFlash.Checked = True Then
             ' The count can only be edited while flashing is turned on.
             numFlash.Enabled = True
             Exit Sub
@@ -209,9 +199,7 @@ Partial Public Class frmTweak
     End Sub
 
     Private Sub btnFlashApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFlashApply.Click
-        Dim ch As Boolean
-        ch = True
-        If optFlash.Checked = ch Then
+        If optFlash.Checked = True Then
             ' A flash count of 0 keeps the button flashing until the window is activated, so the
             ' count box is not used.
             Set_DWORDRegValue(RegType.CURRENT_USER, "Control Panel\Desktop", "ForegroundFlashCount", 0)
@@ -383,7 +371,7 @@ Partial Public Class frmTweak
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         ' Waits at most 5 ms for the program to exit, so the form is not held while the preview
         ' runs.
-        Dim ReturnVal As Object = Shell(PathofApp, AppWinStyle.NormalFocus, True, 5)
+        Shell(PathofApp, AppWinStyle.NormalFocus, True, 5)
         ' Preview runs once per applied manifest.
         btnPreview.Enabled = False
     End Sub
@@ -482,131 +470,97 @@ Partial Public Class frmTweak
     ''' so clearing a box undoes the effect on the next tick.
     ''' </summary>
     Private Sub tmrTransparency_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTransparency.Tick
-        Dim Temp As Boolean
-
-        Dim WinClass As String
-        Dim WinTitle As String
         Dim Window As Integer
 
-        Temp = True
-
-        WinTitle = Nothing
         ' FindWindow takes the class name first and the title second; Nothing matches any title.
         ' Only the first matching top-level window of each class changes, so a second copy of a
         ' program stays as it was.
-        WinClass = "IEFrame"
-        Window = FindWindow(WinClass, WinTitle)
-        If chkIE.Checked = Temp Then
+        Window = FindWindow(WindowClass.IE, Nothing)
+        If chkIE.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "rctrl_renwnd32"
-        WinClass = Nothing
-        ' From here the class name is held in WinTitle and passed first, as the class; WinClass is
-        ' Nothing and matches any title.
-        Window = FindWindow(WinTitle, WinClass)
-        If chkOL.Checked = Temp Then
+        Window = FindWindow(WindowClass.OL, Nothing)
+        If chkOL.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = WindowClass.OLX
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkOE.Checked = Temp Then
+        Window = FindWindow(WindowClass.OLX, Nothing)
+        If chkOE.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "Notepad"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkNotepad.Checked = Temp Then
+        Window = FindWindow(WindowClass.NPad, Nothing)
+        If chkNotepad.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "CabinetWClass"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkCP.Checked = Temp Then
+        Window = FindWindow(WindowClass.CPL, Nothing)
+        If chkCP.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "WMPlayerApp"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkWM.Checked = Temp Then
+        Window = FindWindow(WindowClass.MPL, Nothing)
+        If chkWM.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "ExploreWClass"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkWE.Checked = Temp Then
+        Window = FindWindow(WindowClass.WE, Nothing)
+        If chkWE.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "BaseBar"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkStartMenu.Checked = Temp Then
+        Window = FindWindow(WindowClass.SMenu, Nothing)
+        If chkStartMenu.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "OpusApp"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkMSWord.Checked = Temp Then
+        Window = FindWindow(WindowClass.MSWord, Nothing)
+        If chkMSWord.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "mIRC32"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkmIRC.Checked = Temp Then
+        Window = FindWindow(WindowClass.mirc, Nothing)
+        If chkmIRC.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "MSPhotoEditor32MainClass"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkPEdit.Checked = Temp Then
+        Window = FindWindow(WindowClass.PEdit, Nothing)
+        If chkPEdit.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "XLMAIN"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkXcel.Checked = Temp Then
+        Window = FindWindow(WindowClass.XCel, Nothing)
+        If chkXcel.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
         End If
 
-        WinTitle = "SciCalc"
-        WinClass = Nothing
-        Window = FindWindow(WinTitle, WinClass)
-        If chkCalc.Checked = Temp Then
+        Window = FindWindow(WindowClass.Calc, Nothing)
+        If chkCalc.Checked = True Then
             SetTransparent(nmTLevel.Value, Window)
         Else
             SetTransparent(255, Window)
@@ -627,11 +581,8 @@ Partial Public Class frmTweak
 
     '--  Transparency Effect
     Private Sub chkEFX_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEFX.CheckedChanged
-        Dim Temp As Boolean
-        Temp = True
-
         '-- Disable Frame
-        If chkEFX.Checked = Temp Then
+        If chkEFX.Checked = True Then
             tmrTransparency.Enabled = False
             fraEFX.Enabled = False
 

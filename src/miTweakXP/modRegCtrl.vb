@@ -234,7 +234,6 @@ Module modRegCtrl
     Public Function UserName() As String
         Dim lpBuff As String
         Dim nSize As Integer
-        Dim rUserName As String
 
         lpBuff = Space(255)
         ' nSize goes in as the buffer capacity. GetUserName replaces it with the characters
@@ -243,8 +242,7 @@ Module modRegCtrl
         GetUserName(lpBuff, nSize)
         ' Drops the terminating null. For example, a 5-letter name returns nSize 6, and Left keeps
         ' 5 characters.
-        rUserName = Convert.ToString(Left$(lpBuff, nSize - 1))
-        UserName = rUserName
+        UserName = Left$(lpBuff, nSize - 1)
     End Function
 
     'Use to get information from Registry
