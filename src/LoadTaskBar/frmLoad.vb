@@ -24,7 +24,7 @@ Partial Public Class frmLoad
 
         Dim hTaskBar As Integer
         Dim hUpdate As Integer
-        Dim sTaskBar As [String]
+        Dim sTaskBar As String
 
         ' Specify the Window Class of the Taskbar
         sTaskBar = "Shell_TrayWnd"

@@ -162,7 +162,7 @@ Partial Public Class frmTweak
             Kill(txtVSPath.Text & ".manifest")
             StatusBar_Text("The Visual Style had been uninstalled successfully!")
         Else
-            MessageBox.Show("Visual Style had not yet been applied to " + CStr(txtVSPath.Text) + " just yet!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Visual Style had not yet been applied to " + txtVSPath.Text + " just yet!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
     End Sub

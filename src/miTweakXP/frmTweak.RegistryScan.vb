@@ -58,7 +58,7 @@ Partial Public Class frmTweak
 
         'Get the Logon Text
         '-----------------------------------------------
-        StrReg_Val = Get_Regkey(RegType.LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", ("LegalNoticeText"))
+        StrReg_Val = Get_Regkey(RegType.LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "LegalNoticeText")
         If StrReg_Val <> "None" Then
             txtLoginCaption.Text = StrReg_Val
         End If
@@ -87,7 +87,7 @@ Partial Public Class frmTweak
         If StrReg_Val <> "None" Then
             ' HungAppTimeout is stored in milliseconds and shown in seconds, so "5000" becomes 5.
             ' A missing value falls back to 20.
-            numEndTOut.Value = CDec(StrReg_Val / 1000)
+            numEndTOut.Value = StrReg_Val / 1000
         Else
             numEndTOut.Value = 20
         End If
@@ -173,7 +173,7 @@ Partial Public Class frmTweak
 
         Else
             optFlashTimes.Checked = True
-            numFlash.Value = CDec(StrReg_Val)
+            numFlash.Value = StrReg_Val
 
         End If
 
@@ -244,7 +244,7 @@ Partial Public Class frmTweak
         '------------------------------------------------------------------------------------------------------------
         'Get the IE Background Bitmap
         '------------------------------------------------------------------------------------------------------------
-        StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Internet Explorer\Toolbar", ("BackBitmapIE5"))
+        StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Internet Explorer\Toolbar", "BackBitmapIE5")
         If StrReg_Val = "None" Or Len(StrReg_Val) = 0 Then
             txtIEPic.Text = ""
         Else
@@ -252,7 +252,7 @@ Partial Public Class frmTweak
         End If
 
         'Get the IE Customize ------------------------------------------------------------------------------------------------------------
-        StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Internet Explorer\Main", ("Window Title"))
+        StrReg_Val = Get_Regkey(RegType.CURRENT_USER, "Software\Microsoft\Internet Explorer\Main", "Window Title")
         ' The default window title is treated as no custom title, so the box stays empty.
         If (StrReg_Val = "None") Or (StrReg_Val = "Microsoft Internet Explorer") Then
             txtIETitle.Text = ""
@@ -310,12 +310,12 @@ Partial Public Class frmTweak
             ' The CPU setting is capped at 38 for numCPU, so a stored 40 shows as 38. A missing
             ' value shows 24.
             If CType(StrReg_Val, Integer) > 38 Then
-                numCPU.Value = CDec(38)
+                numCPU.Value = 38
             Else
-                numCPU.Value = CDec(CType(StrReg_Val, Integer))
+                numCPU.Value = CType(StrReg_Val, Integer)
             End If
         Else
-            numCPU.Value = CDec(24)
+            numCPU.Value = 24
         End If
 
         'Get Recycle Bin Label
@@ -331,9 +331,9 @@ Partial Public Class frmTweak
         '------------------------------------------------------------------------------------------------------------
         StrReg_Val = Get_Regkey(RegType.LOCAL_MACHINE, "SYSTEM\CurrentControlSet\Control\Session Manager", "AutoChkTimeOut")
         If StrReg_Val <> "None" Then
-            numScanDsk.Value = CDec(CType(StrReg_Val, Integer))
+            numScanDsk.Value = CType(StrReg_Val, Integer)
         Else
-            numScanDsk.Value = CDec(10)
+            numScanDsk.Value = 10
             ' This runs during the startup scan, so a missing AutoChkTimeOut is written back as 10
             ' even if the user changes nothing. Reading the settings can therefore change the
             ' registry.
@@ -357,7 +357,7 @@ Partial Public Class frmTweak
             ' A missing TaskBarValue puts the slider at its maximum and sets LastTransVal to
             ' "255". A stored value is used for both.
             trkTransTB.Value = trkTransTB.Maximum
-            LastTransVal = CStr(255)
+            LastTransVal = "255"
         Else
             trkTransTB.Value = CInt(StrReg_Val)
             LastTransVal = CStr(CInt(StrReg_Val))
@@ -599,9 +599,9 @@ Partial Public Class frmTweak
         If chkRunTask.Checked = True Then
             ' Set Delay Startup Trans Value
             ' --- Begin Code for setting Delayed transvalue Code ===
-            Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", ("TaskBarValue"), CStr(trkTransTB.Value))
+            Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Explorer\VisualEffects", "TaskBarValue", CStr(trkTransTB.Value))
             ' The Run entry points to LoadTaskBar.exe in the program's own folder.
-            Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Run", "TransBar", (AppPath & "\LoadTaskBar.exe"))
+            Set_StrRegValue(RegType.CURRENT_USER, "Software\Microsoft\Windows\CurrentVersion\Run", "TransBar", AppPath & "\LoadTaskBar.exe")
         Else
 
             Dim SoftKey As RegistryKey

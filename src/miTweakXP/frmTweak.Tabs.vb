@@ -266,7 +266,7 @@ Partial Public Class frmTweak
 
         ' numEndTOut is in seconds and HungAppTimeout in milliseconds, so 5 is stored as "5000".
         ' Like AutoEndTasks, it is written as a string.
-        Set_StrRegValue(RegType.CURRENT_USER, "Control Panel\Desktop", "HungAppTimeout", CStr(numEndTOut.Value * 1000))
+        Set_StrRegValue(RegType.CURRENT_USER, "Control Panel\Desktop", "HungAppTimeout", numEndTOut.Value * 1000)
         StatusBar_Text("Tweak applied successfully, please log off to make changes in effect!")
     End Sub
 
@@ -315,7 +315,7 @@ Partial Public Class frmTweak
         ' dwTotalPhys is total physical memory in bytes: 536870912 / 1024 / 1024 gives 512 MB.
         ' CLng rounds any fraction.
         IOPageLimit = CLng(ResultMEM.dwTotalPhys / 1024 / 1024)
-        lblIOPageLimit.Text = "You have " & CStr(IOPageLimit) & " MB of RAM available.  You should  use the RAM optimization."
+        lblIOPageLimit.Text = "You have " & IOPageLimit & " MB of RAM available.  You should  use the RAM optimization."
         lblIOPageLimit.Refresh()
 
     End Sub

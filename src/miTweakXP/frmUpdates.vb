@@ -35,7 +35,7 @@ Public Class frmUpdates
             Dim Newer As Integer = New Version(Split(strUpdates, " ")(0)).CompareTo(New Version("2.3.3"))
             If Newer > 0 OrElse (Newer = 0 AndAlso StrComp(strUpdates, "2.3.3 R/2") > 0) Then
 
-                Dim Selection As DialogResult = MessageBox.Show("There is a new version " + CStr(strUpdates) + " available from the web, do you want to download it?", "Update is available", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+                Dim Selection As DialogResult = MessageBox.Show("There is a new version " + strUpdates + " available from the web, do you want to download it?", "Update is available", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
 
                 If Selection = DialogResult.Yes Then
                     prgUpdate.Visible = True
