@@ -307,7 +307,7 @@ Partial Public Class frmTweak
         stsNote.Text = "miTweak-XP"
         stsNote.Refresh()
 
-        Me.Text = "miTweak-XP (2.3.3 R/2)"
+        Me.Text = "miTweak-XP (" & Version_Number & ")"
 
         Dim ResultMEM As MEMORYSTATUS
         GlobalMemoryStatus(ResultMEM)

@@ -32,8 +32,8 @@ Public Class frmUpdates
 
             ' The version numbers are compared as numbers, so 2.3.10 is newer than 2.3.3; the release
             ' text after them decides only between equal numbers.
-            Dim Newer As Integer = New Version(Split(strUpdates, " ")(0)).CompareTo(New Version("2.3.3"))
-            If Newer > 0 OrElse (Newer = 0 AndAlso StrComp(strUpdates, "2.3.3 R/2") > 0) Then
+            Dim Newer As Integer = New Version(Split(strUpdates, " ")(0)).CompareTo(New Version(Split(Version_Number, " ")(0)))
+            If Newer > 0 OrElse (Newer = 0 AndAlso StrComp(strUpdates, Version_Number) > 0) Then
 
                 Dim Selection As DialogResult = MessageBox.Show("There is a new version " + strUpdates + " available from the web, do you want to download it?", "Update is available", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
 

@@ -114,7 +114,7 @@ Module modRegCtrl
     ''' </summary>
     Public Class RegPath
         ''' <summary>
-        ''' Starts at .DEFAULT, so it only resolves under the Users hive (RegType 3).
+        ''' Starts at .DEFAULT, so it only resolves under the Users hive (RegType.LOCAL_USERS).
         ''' </summary>
         Public Const LoginTheme As String = ".DEFAULT\Software\Microsoft\Windows\CurrentVersion\ThemeManager"
         Public Const ForceExit As String = "Control Panel\Desktop"
@@ -201,8 +201,7 @@ Module modRegCtrl
     End Class
 
     ''' <summary>
-    ''' These numbers are matched as literals 1, 2 and 3 in every Select Case below. Renumbering
-    ''' them makes those functions skip the hive and leave the handle unset.
+    ''' The hive that each registry function below opens.
     ''' </summary>
     Public Enum RegType
         LOCAL_MACHINE = 1
@@ -250,14 +249,11 @@ Module modRegCtrl
         Dim GetKey_Answer As String
         Dim RegHandle As Microsoft.Win32.RegistryKey
         Select Case WhichType
-            Case 1
-                ' LOCAL_MACHINE
+            Case RegType.LOCAL_MACHINE
                 RegHandle = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(RegPath)
-            Case 2
-                ' CURRENT_USER
+            Case RegType.CURRENT_USER
                 RegHandle = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(RegPath)
-            Case 3
-                ' LOCAL_USERS
+            Case RegType.LOCAL_USERS
                 RegHandle = Microsoft.Win32.Registry.Users.OpenSubKey(RegPath)
         End Select
         If RegHandle Is Nothing Then Return "None"
@@ -272,16 +268,13 @@ Module modRegCtrl
         Dim tempRegHandle As Microsoft.Win32.RegistryKey
         Dim tempsave As String()
         Select Case a_Type
-            Case 2
-                'CURRENT_USER
+            Case RegType.CURRENT_USER
                 tempRegHandle = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(a_regpath)
                 tempsave = tempRegHandle.GetValueNames()
-            Case 1
-                'LOCAL_MACHINE
+            Case RegType.LOCAL_MACHINE
                 tempRegHandle = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(a_regpath)
                 tempsave = tempRegHandle.GetSubKeyNames()
-            Case 3
-                'LOCAL_USERS
+            Case RegType.LOCAL_USERS
                 tempRegHandle = Microsoft.Win32.Registry.Users.OpenSubKey(a_regpath)
                 tempsave = tempRegHandle.GetValueNames()
         End Select
@@ -295,14 +288,11 @@ Module modRegCtrl
         Dim tempRegHandle As Microsoft.Win32.RegistryKey
 
         Select Case c_whichType
-            Case 1
-                'LOCAL_MACHINE
+            Case RegType.LOCAL_MACHINE
                 tempRegHandle = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(c_RegPath)
-            Case 2
-                'CURRENT_USER
+            Case RegType.CURRENT_USER
                 tempRegHandle = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(c_RegPath)
-            Case 3
-                'LOCAL_USERS
+            Case RegType.LOCAL_USERS
                 tempRegHandle = Microsoft.Win32.Registry.Users.CreateSubKey(c_RegPath)
         End Select
 
@@ -315,16 +305,13 @@ Module modRegCtrl
         Dim tempRegHandle As Microsoft.Win32.RegistryKey
 
         Select Case s_Type
-            Case 1
-                'LOCAL_MACHINE
+            Case RegType.LOCAL_MACHINE
                 tempRegHandle = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(s_Path, True)
                 tempRegHandle.SetValue(s_Name, s_Value)
-            Case 2
-                'CURRENT_USER
+            Case RegType.CURRENT_USER
                 tempRegHandle = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(s_Path, True)
                 tempRegHandle.SetValue(s_Name, s_Value)
-            Case 3
-                'LOCAL_USERS
+            Case RegType.LOCAL_USERS
                 tempRegHandle = Microsoft.Win32.Registry.Users.OpenSubKey(s_Path, True)
                 tempRegHandle.SetValue(s_Name, s_Value)
         End Select
@@ -338,16 +325,13 @@ Module modRegCtrl
         Dim tempRegHandle As Microsoft.Win32.RegistryKey
 
         Select Case w_Type
-            Case 1
-                'LOCAL_MACHINE
+            Case RegType.LOCAL_MACHINE
                 tempRegHandle = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(w_Path, True)
                 tempRegHandle.SetValue(w_Name, w_Value)
-            Case 2
-                'CURRENT_USER
+            Case RegType.CURRENT_USER
                 tempRegHandle = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(w_Path, True)
                 tempRegHandle.SetValue(w_Name, w_Value)
-            Case 3
-                'LOCAL_USERS
+            Case RegType.LOCAL_USERS
                 tempRegHandle = Microsoft.Win32.Registry.Users.OpenSubKey(w_Path, True)
                 tempRegHandle.SetValue(w_Name, w_Value)
         End Select
@@ -359,14 +343,11 @@ Module modRegCtrl
     Public Function Delete_RegKey(ByVal d_Type As RegType, ByVal d_Path As String)
 
         Select Case d_Type
-            Case 1
-                'LOCAL_MACHINE
+            Case RegType.LOCAL_MACHINE
                 Microsoft.Win32.Registry.LocalMachine.DeleteSubKey(d_Path)
-            Case 2
-                'CURRENT_USER
+            Case RegType.CURRENT_USER
                 Microsoft.Win32.Registry.CurrentUser.DeleteSubKey(d_Path)
-            Case 3
-                'LOCAL_USERS
+            Case RegType.LOCAL_USERS
                 Microsoft.Win32.Registry.Users.DeleteSubKey(d_Path)
         End Select
 
