@@ -1,7 +1,5 @@
-Imports Cable.Utility
 Imports Microsoft.Win32
 Imports System.ServiceProcess
-Imports Cable.Misc
 Partial Public Class frmTweak
     Inherits System.Windows.Forms.Form
 

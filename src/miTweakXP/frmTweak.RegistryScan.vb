@@ -155,7 +155,6 @@ Partial Public Class frmTweak
             optFlash.Enabled = False
             optFlashTimes.Enabled = False
             btnFlashApply.Enabled = False
-            btnFlashApply.Enabled = False
 
         Else
             chkFlash.Checked = True

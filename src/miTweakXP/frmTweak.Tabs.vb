@@ -290,7 +290,6 @@ Partial Public Class frmTweak
             chkAReboot.Enabled = False
             chkMP3.Enabled = False
             btnOwnApply.Enabled = False
-            btnLoginApply.Enabled = False
             chkPaging.Enabled = False
             chkClearPage.Enabled = False
             btnScanDskTOut.Enabled = False
