@@ -23,7 +23,7 @@ Partial Class frmSplash
 	Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 	Friend WithEvents LoadingTimer As System.Timers.Timer
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents lblDisclaimer As System.Windows.Forms.Label
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.
 	'Do not modify it using the code editor.
@@ -33,7 +33,7 @@ Partial Class frmSplash
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.LoadingTimer = New System.Timers.Timer
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.lblDisclaimer = New System.Windows.Forms.Label
+        Me.lblStatus = New System.Windows.Forms.Label
         CType(Me.LoadingTimer, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -74,19 +74,19 @@ Partial Class frmSplash
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
-        'lblDisclaimer
+        'lblStatus
         '
-        Me.lblDisclaimer.ForeColor = System.Drawing.Color.DimGray
-        Me.lblDisclaimer.Location = New System.Drawing.Point(7, 304)
-        Me.lblDisclaimer.Name = "lblDisclaimer"
-        Me.lblDisclaimer.Size = New System.Drawing.Size(452, 89)
-        Me.lblDisclaimer.TabIndex = 1
+        Me.lblStatus.ForeColor = System.Drawing.Color.DimGray
+        Me.lblStatus.Location = New System.Drawing.Point(7, 304)
+        Me.lblStatus.Name = "lblStatus"
+        Me.lblStatus.Size = New System.Drawing.Size(452, 89)
+        Me.lblStatus.TabIndex = 1
         '
         'frmSplash
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(460, 408)
-        Me.Controls.Add(Me.lblDisclaimer)
+        Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.progLoad)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.GroupBox1)

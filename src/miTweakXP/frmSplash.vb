@@ -19,8 +19,8 @@ Public Class frmSplash
         Me.Update()
         LoadingTimer.Enabled = True
         progLoad.Value = 10
-        lblDisclaimer.Text = "Loading, please wait..."
-        lblDisclaimer.Refresh()
+        lblStatus.Text = "Loading, please wait..."
+        lblStatus.Refresh()
         Thread.Sleep(1000)
 
         ' Must come before reading CurrentPrincipal, or the DirectCast would not receive a
@@ -29,13 +29,13 @@ Public Class frmSplash
         Dim principal As WindowsPrincipal = DirectCast(Thread.CurrentPrincipal, WindowsPrincipal)
 
         progLoad.Value = 30
-        lblDisclaimer.Text = "Checking Admin privileges..."
-        lblDisclaimer.Refresh()
+        lblStatus.Text = "Checking Admin privileges..."
+        lblStatus.Refresh()
         Thread.Sleep(500)
         isAdmin = principal.IsInRole(WindowsBuiltInRole.Administrator)
         progLoad.Value = 60
-        lblDisclaimer.Text = "Checking Guest privileges..."
-        lblDisclaimer.Refresh()
+        lblStatus.Text = "Checking Guest privileges..."
+        lblStatus.Refresh()
         Thread.Sleep(500)
         isGuest = principal.IsInRole(WindowsBuiltInRole.Guest)
         ' End stops the whole process.
@@ -50,8 +50,8 @@ Public Class frmSplash
                 Exit Sub
             End If
             progLoad.Value = 90
-            lblDisclaimer.Text = "Checking for Logon Service..."
-            lblDisclaimer.Refresh()
+            lblStatus.Text = "Checking for Logon Service..."
+            lblStatus.Refresh()
             Thread.Sleep(300)
 
             Dim randomizerSvc As New System.ServiceProcess.ServiceController("Dormevel.NET Logon Theme Randomizer")
@@ -82,8 +82,8 @@ Public Class frmSplash
             randomizerSvc = Nothing
 
             progLoad.Value = 100
-            lblDisclaimer.Text = "Finish verifying, please wait!"
-            lblDisclaimer.Refresh()
+            lblStatus.Text = "Finish verifying, please wait!"
+            lblStatus.Refresh()
             Thread.Sleep(500)
             principal = Nothing
         End If

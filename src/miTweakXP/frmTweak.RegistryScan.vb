@@ -8,7 +8,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmTweak
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
+#Region " Windows XP Check "
 
     Private Sub get_OSVersion()
 
