@@ -31,7 +31,6 @@ Partial Class frmTweak
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Label63 As System.Windows.Forms.Label
 
-    Private clname As WindowClass = New WindowClass()
     Private components As System.ComponentModel.IContainer
 
     Public Sub New()
