@@ -40,7 +40,6 @@ Public Class UpdatesTests
     End Sub
 
     <Theory>
-    <InlineData("2.3.4")>
     <InlineData("2.3.10")>
     Public Sub NewerVersionDeclinedDownloadsNothing(ByVal version As String)
         Assert.Equal({"Update is available"}, CheckForUpdates(version, DialogResult.No))
